@@ -1,4 +1,4 @@
-Namespace DataTemplate
+Namespace Global.DataTemplate
 ''' <summary>
 ''' Plain copy of one TbHeaderSpt row; GetHeaderSpt leaves every field at its default when no row
 ''' matches.

@@ -9,8 +9,8 @@ Partial Public Class ListCetak
     'Required by the Windows Form Designer
 
     Dim DocToPrint As PrintDocument
-    Dim tplHdr As HeaderSpt
-    Dim tplPrf As ProfileWajibPajak
+    Dim tplHdr As DataTemplate.HeaderSpt
+    Dim tplPrf As DataTemplate.ProfileWajibPajak
 
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()

@@ -133,9 +133,9 @@ Partial Public Class Induk
             Else
                 qty = CInt(FormatPlainNumber(I24.Text, False))
             End If
-            ' For example, with b = B, PtkpTambahan = T and 2 dependants, this gives B + 3T. The
+            ' For example, with Ptkp = B, PtkpTambahan = T and 2 dependants, this gives B + 3T. The
             ' I25 branch gives 2B + 3T, and the last branch gives B + 2T.
-            ptkp = LapisanPtkp(idptkp).b + LapisanPtkp(idptkp).PtkpTambahan + LapisanPtkp(idptkp).PtkpTambahan * qty
+            ptkp = LapisanPtkp(idptkp).Ptkp + LapisanPtkp(idptkp).PtkpTambahan + LapisanPtkp(idptkp).PtkpTambahan * qty
             I22.Text = ""
             I26.Text = ""
         ElseIf I25.Checked Then
@@ -144,7 +144,7 @@ Partial Public Class Induk
             Else
                 qty = CInt(FormatPlainNumber(I26.Text, False))
             End If
-            ptkp = LapisanPtkp(idptkp).b + LapisanPtkp(idptkp).b + LapisanPtkp(idptkp).PtkpTambahan + LapisanPtkp(idptkp).PtkpTambahan * qty
+            ptkp = LapisanPtkp(idptkp).Ptkp + LapisanPtkp(idptkp).Ptkp + LapisanPtkp(idptkp).PtkpTambahan + LapisanPtkp(idptkp).PtkpTambahan * qty
             I22.Text = ""
             I24.Text = ""
         Else
@@ -153,7 +153,7 @@ Partial Public Class Induk
             Else
                 qty = CInt(FormatPlainNumber(I22.Text, False))
             End If
-            ptkp = LapisanPtkp(idptkp).b + LapisanPtkp(idptkp).PtkpTambahan * qty
+            ptkp = LapisanPtkp(idptkp).Ptkp + LapisanPtkp(idptkp).PtkpTambahan * qty
             I24.Text = ""
             I26.Text = ""
         End If

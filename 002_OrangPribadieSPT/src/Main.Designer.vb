@@ -32,6 +32,9 @@ Partial Class Main
         Me.MenuIsiSpt = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuInduk = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuPhMt = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuL2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuL4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuPp46 = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -91,7 +94,7 @@ Partial Class Main
         '
         'MenuIsiSpt
         '
-        Me.MenuIsiSpt.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuInduk, Me.MenuPhMt})
+        Me.MenuIsiSpt.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuInduk, Me.MenuL2, Me.MenuL4, Me.MenuPp46, Me.MenuPhMt})
         Me.MenuIsiSpt.Name = "MenuIsiSpt"
         Me.MenuIsiSpt.Text = "&Isi SPT"
         '
@@ -104,6 +107,21 @@ Partial Class Main
         '
         Me.MenuPhMt.Name = "MenuPhMt"
         Me.MenuPhMt.Text = "Perhitungan PH - &MT"
+        '
+        'MenuL2
+        '
+        Me.MenuL2.Name = "MenuL2"
+        Me.MenuL2.Text = "L&ampiran II"
+        '
+        'MenuL4
+        '
+        Me.MenuL4.Name = "MenuL4"
+        Me.MenuL4.Text = "Lampiran I&V"
+        '
+        'MenuPp46
+        '
+        Me.MenuPp46.Name = "MenuPp46"
+        Me.MenuPp46.Text = "&PP 46"
         '
         'Main
         '
@@ -136,4 +154,7 @@ Partial Class Main
     Friend WithEvents MenuIsiSpt As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuInduk As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuPhMt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuL2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuL4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuPp46 As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -97,4 +97,16 @@ Public Class Main
         TampilkanAnak(New PhMt)
     End Sub
 
+    Private Sub MenuL2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuL2.Click
+        TampilkanAnak(New SPT_1770.L2)
+    End Sub
+
+    Private Sub MenuL4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuL4.Click
+        TampilkanAnak(New SPT_1770.L4)
+    End Sub
+
+    Private Sub MenuPp46_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuPp46.Click
+        TampilkanAnak(New SPT_1770.Pp46)
+    End Sub
+
 End Class

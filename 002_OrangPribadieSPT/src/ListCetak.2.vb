@@ -107,7 +107,7 @@ Partial Public Class ListCetak
             e.Graphics.DrawRectangle(penGaris, 655, 90, 20, 15)
             ' The mark is drawn only for a revision number above zero. The label always shows the
             ' number, including 0.
-            If tplHdr.RevNo > 0 Then e.Graphics.DrawString("x", fntTextForm12, System.Drawing.Brushes.Black, New PointF(600, 92))
+            If tplHdr.RevNo > 0 Then e.Graphics.DrawString("x", fntTextForm12, System.Drawing.Brushes.Black, New PointF(660, 92))
             e.Graphics.DrawString("SPT PEMBETULAN KE-" & tplHdr.RevNo, fntTextForm8, System.Drawing.Brushes.Black, New PointF(677, 94))
 
             '--- Kotak NPWP

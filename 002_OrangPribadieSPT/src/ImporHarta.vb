@@ -392,10 +392,10 @@ Public Class ImporHarta
                 StatusThread = "Memproses record ke-" & CurrPbValue & " dari " & MaxPbValue
                 Dim InpDet As New DataTemplate.DetilList
                 InpDet.JnsTrans = R("idharta")
-                InpDet.Nama = AddQuoteOnSql(R("namaharta"))
+                InpDet.Nama = R("namaharta")
                 InpDet.Ket1 = R("thn")
                 InpDet.A1 = FormatPlainNumber(R("harga"), False)
-                InpDet.Ket2 = AddQuoteOnSql(R("ket"))
+                InpDet.Ket2 = R("ket")
                 ' Only these two return types are saved. Rows with any other jnsspt are skipped
                 ' without being reported.
                 If R("jnsspt") = JenisSPT.SPT17700115 Then

@@ -308,12 +308,13 @@ Partial Public Class Induk
             I45.Checked = IIf(Idk.Attribute45 = 0, False, True)
             I46.Checked = IIf(Idk.Attribute46 = 0, False, True)
 
-            I47.Text = FormatRupiah(Idk.Attribute47, False)
-
             I48.Checked = IIf(Idk.Attribute48 = 0, False, True)
             I49.Checked = IIf(Idk.Attribute49 = 0, False, True)
             I50.Checked = IIf(Idk.Attribute50 = 0, False, True)
-            I51.Checked = IIf(Idk.Attribute51 = 0, False, True)
+
+            ' Loaded after I48 to I50, whose handlers set I47.
+            I47.Text = FormatRupiah(Idk.Attribute47, False)
+
             I52.Checked = IIf(Idk.Attribute52 = 0, False, True)
             I53.Checked = IIf(Idk.Attribute53 = 0, False, True)
             I54.Checked = IIf(Idk.Attribute54 = 0, False, True)
@@ -332,6 +333,8 @@ Partial Public Class Induk
 
             I66.Checked = IIf(Idk.Attribute66 = 0, False, True)
             I67.Checked = IIf(Idk.Attribute67 = 0, False, True)
+            ' Loaded after I66 and I67, whose handlers set I51.
+            I51.Checked = IIf(Idk.Attribute51 = 0, False, True)
             I68.Text = Idk.Attribute68
             I69.Text = Idk.Attribute69
             I70.Text = Idk.Attribute70

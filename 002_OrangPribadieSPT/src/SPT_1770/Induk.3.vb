@@ -521,6 +521,33 @@ Partial Public Class Induk
         End If
     End Sub
 
+    ''' <summary>
+    ''' With own calculation, I29 is opened for entry and HitungOtomatis leaves it alone; without,
+    ''' it is locked and computed again.
+    ''' </summary>
+    Private Sub ChFgPph_CheckedChanged(sender As Object, e As EventArgs) Handles ChFgPph.CheckedChanged
+        If sender.Checked Then
+            I29.ReadOnly = False
+            I29.BackColor = SystemColors.Window
+        Else
+            I29.ReadOnly = True
+            I29.BackColor = Color.Yellow
+            Me.HitungOtomatis()
+        End If
+    End Sub
+
+    Private Sub I66_CheckedChanged(sender As Object, e As EventArgs) Handles I66.CheckedChanged
+        If sender.Checked Then
+            UbahWajibPajakOrKuasa(True)
+        End If
+    End Sub
+
+    Private Sub I67_CheckedChanged(sender As Object, e As EventArgs) Handles I67.CheckedChanged
+        If sender.Checked Then
+            UbahWajibPajakOrKuasa(False)
+        End If
+    End Sub
+
 #End Region
 
 #Region "Perhitungan"
@@ -538,6 +565,17 @@ Partial Public Class Induk
 
     Private Sub I25_CheckedChanged(sender As Object, e As EventArgs) Handles I25.CheckedChanged
         HitungPtkp()
+        Me.HitungOtomatis()
+    End Sub
+
+    ''' <summary>
+    ''' PH and MT leave I29 to the PH/MT sheet, so choosing or leaving either recomputes the rest.
+    ''' </summary>
+    Private Sub I9_CheckedChanged(sender As Object, e As EventArgs) Handles I9.CheckedChanged
+        Me.HitungOtomatis()
+    End Sub
+
+    Private Sub I10_CheckedChanged(sender As Object, e As EventArgs) Handles I10.CheckedChanged
         Me.HitungOtomatis()
     End Sub
 

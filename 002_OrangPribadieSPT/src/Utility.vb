@@ -96,10 +96,6 @@ Friend Module Utility
         Return npwp.Replace(".", "").Replace("-", "")
     End Function
 
-    Friend Function AddQuoteOnSql(ByVal value As String) As String
-        Return value.Replace("'", "''")
-    End Function
-
     ''' <summary>
     ''' 1 gives "Januari", 12 "Desember".
     ''' </summary>

@@ -263,19 +263,19 @@ Partial Public Class Induk
         Idk.setData(54) = Math.Abs(CInt(I54.Checked))
         Idk.setData(55) = Math.Abs(CInt(I55.Checked))
         Idk.setData(56) = Math.Abs(CInt(I56.Checked))
-        Idk.setData(57) = AddQuoteOnSql(I57.Text)
+        Idk.setData(57) = I57.Text
         Idk.setData(58) = Math.Abs(CInt(I58.Checked))
         Idk.setData(59) = Math.Abs(CInt(I59.Checked))
-        Idk.setData(60) = AddQuoteOnSql(I60.Text)
+        Idk.setData(60) = I60.Text
         Idk.setData(61) = Math.Abs(CInt(I61.Checked))
         Idk.setData(62) = Math.Abs(CInt(I62.Checked))
         Idk.setData(63) = Math.Abs(CInt(I63.Checked))
         Idk.setData(64) = Math.Abs(CInt(I64.Checked))
-        Idk.setData(65) = AddQuoteOnSql(I65.Text)
+        Idk.setData(65) = I65.Text
         Idk.setData(66) = Math.Abs(CInt(I66.Checked))
         Idk.setData(67) = Math.Abs(CInt(I67.Checked))
-        Idk.setData(68) = AddQuoteOnSql(I68.Text)
-        Idk.setData(69) = AddQuoteOnSql(I69.Text)
+        Idk.setData(68) = I68.Text
+        Idk.setData(69) = I69.Text
         Idk.setData(70) = RemoveFormatNpwp(I70.Text)
         ' FgPph is stored as the character "1" or "0", kept separate from the numbered fields.
         If ChFgPph.Checked Then

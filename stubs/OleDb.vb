@@ -82,7 +82,7 @@ Public Class OleDbCommand
                 If m.Value = "&" Then Return "||"
                 If m.Groups("bare").Success Then
                     If columns Is Nothing Then columns = ColumnNames()
-                    If columns.Contains(m.Value) OrElse {"NULL", "TRUE", "FALSE", "SELECT"}.Contains(m.Value.ToUpper()) Then Return m.Value
+                    If columns.Contains(m.Value) Then Return m.Value
                 End If
                 n += 1
                 cmd.Parameters.AddWithValue("@p" & n, Parameters.Values(n - 1))

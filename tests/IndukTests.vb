@@ -36,11 +36,7 @@ Public Class IndukTests
         p.namak = "Kuasa Satu" : p.npwpk = "987654321012000"
         Dim main = Ui.StartMain(p)
         Try
-            Call New Ui().OnForm(Of BuatSpt)(Sub(b)
-                                                 b.thPjk.Text = "2016" : b.revNo.Text = "0"
-                                                 b.RadioButton2.Checked = True : b.RadioButton1.Checked = True
-                                                 b.Button1.PerformClick()
-                                             End Sub).Run(Ui.Click(main.MenuBuat))
+            Ui.Buat(main, "2016")
             Dim f = Buka(main)
             Assert.True(f.I7.Checked)
 

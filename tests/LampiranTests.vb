@@ -8,19 +8,10 @@ Imports OrangPribadi.eSPT.SPT_1770
 ''' </summary>
 Public Class LampiranTests
 
-    Private Shared Function Db() As String
-        Return Utility.ACCESS_FILE_PATH
-    End Function
-
     ' The program with a 1770 return for 2016 made and open, and the list shown from the menu.
     Private Shared Function Buka(Of T As Form)(ByVal menu As Func(Of Main, ToolStripMenuItem), ByRef main As Main) As T
         main = Ui.StartMain(Ui.Profile())
-        Dim u As New Ui
-        u.OnForm(Of BuatSpt)(Sub(f)
-                                  f.thPjk.Text = "2016"
-                                  f.RadioButton2.Checked = True : f.RadioButton1.Checked = True
-                                  f.Button1.PerformClick()
-                              End Sub).Run(Ui.Click(main.MenuBuat))
+        Ui.Buat(main, "2016")
         menu(main).PerformClick()
         Return main.MdiChildren.OfType(Of T)().Single()
     End Function
@@ -53,7 +44,7 @@ Public Class LampiranTests
     End Function
 
     Private Shared Function Induk(ByVal kolom As String) As Object
-        Return TestDb.Scalar(Db, "SELECT " & kolom & " FROM TbIndukSpt WHERE IdSpt = " & Utility.SESSION_SPT.IdSpt)
+        Return TestDb.Scalar(Ui.Db, "SELECT " & kolom & " FROM TbIndukSpt WHERE IdSpt = " & Utility.SESSION_SPT.IdSpt)
     End Function
 
     <Fact>
@@ -68,7 +59,7 @@ Public Class LampiranTests
                 End Sub)
             Assert.Equal("PT Satu 1|029876543210001|B-1|16/03/2016|23|2,500,000", dimuat)
             Assert.Equal({"PT Satu 1|029876543210001|B-1|16/03/2016|23|3,000,000"}, Baris(l2.DataGridView1))
-            Assert.Equal("1|3000000.0", TestDb.Scalar(Db, "SELECT JmlBp || '|' || JmlA3 FROM TbHeaderList WHERE KdForm = 'D.2.A'"))
+            Assert.Equal("1|3000000.0", TestDb.Scalar(Ui.Db, "SELECT JmlBp || '|' || JmlA3 FROM TbHeaderList WHERE KdForm = 'D.2.A'"))
             ' Nothing is due before the credits, so the 3,000,000 credited is overpaid.
             Assert.Equal("3000000.0|0.0|1.0|3000000.0|3000000.0|1.0", Induk("A32 || '|' || A33 || '|' || A34 || '|' || A35 || '|' || A42 || '|' || A40"))
         Finally
@@ -101,7 +92,7 @@ Public Class LampiranTests
             Assert.Equal({"042 - Sepeda motor|Mobil Avanza|2012|175,000,000|ket 2"}, Baris(l4.DataGridView1))
             Assert.Equal({"109 - Utang lainnya|Bank 2|Jakarta 2|2012|3,000,000"}, Baris(l4.DataGridView2))
             Assert.Equal({"Budi S|3172|Anak|Mahasiswa"}, Baris(l4.DataGridView3))
-            Assert.Equal("175000000.0|3000000.0|1", TestDb.Scalar(Db, "SELECT (SELECT JmlA1 FROM TbHeaderList WHERE KdForm = 'D.4.A') || '|' || (SELECT JmlA1 FROM TbHeaderList WHERE KdForm = 'D.4.B') || '|' || (SELECT JmlBp FROM TbHeaderList WHERE KdForm = 'D.4.C')"))
+            Assert.Equal("175000000.0|3000000.0|1", TestDb.Scalar(Ui.Db, "SELECT (SELECT JmlA1 FROM TbHeaderList WHERE KdForm = 'D.4.A') || '|' || (SELECT JmlA1 FROM TbHeaderList WHERE KdForm = 'D.4.B') || '|' || (SELECT JmlBp FROM TbHeaderList WHERE KdForm = 'D.4.C')"))
         Finally
             main.Dispose()
         End Try
@@ -119,7 +110,7 @@ Public Class LampiranTests
                 End Sub)
             Assert.Equal("012345678901001|KPP Menteng|Jl. Sabang 1|Februari|200,000,000|2,000,000", dimuat)
             Assert.Equal({"012345678901002|KPP Menteng|Jl. Sabang 2|Maret|240,000,000|2,400,000"}, Baris(pp.DataGridView1))
-            Assert.Equal("240000000.0|2400000.0|2400000.0", TestDb.Scalar(Db, "SELECT A31 || '|' || A32 || '|' || A33 FROM TbLampiranSpt WHERE IdFormulir = 4"))
+            Assert.Equal("240000000.0|2400000.0|2400000.0", TestDb.Scalar(Ui.Db, "SELECT A31 || '|' || A32 || '|' || A33 FROM TbLampiranSpt WHERE IdFormulir = 4"))
             Assert.Equal(1.0, Induk("A63"))
         Finally
             main.Dispose()

@@ -7,13 +7,9 @@ Imports OrangPribadi.eSPT
 ''' </summary>
 Public Class MenuTests
 
-    Private Shared Function Db() As String
-        Return Utility.ACCESS_FILE_PATH
-    End Function
-
     ' A return's header and empty Induk row, straight into the database; gives its id.
     Private Shared Function Spt(ByVal jenis As Integer, ByVal tahun As Integer, ByVal revisi As Integer) As String
-        Using h As New DataAccess.HeaderSpt(Db), i As New DataAccess.IndukSpt(Db)
+        Using h As New DataAccess.HeaderSpt(Ui.Db), i As New DataAccess.IndukSpt(Ui.Db)
             h.Open() : i.Open()
             h.CreateSpt(CStr(jenis), tahun, revisi, 1, tahun, 12, tahun)
             Dim id = h.GetHeaderSpt(CStr(jenis), tahun, revisi, 1, tahun, 12, tahun).Id
@@ -43,7 +39,7 @@ Public Class MenuTests
         Dim dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
         Try
             Dim id1770 = Spt(0, 2016, 0), id1770S = Spt(1, 2015, 0)
-            Using l As New DataAccess.LampiranSpt(Db), i As New DataAccess.InputList(Db), r As New DataAccess.Referensi(Db)
+            Using l As New DataAccess.LampiranSpt(Ui.Db), i As New DataAccess.InputList(Ui.Db), r As New DataAccess.Referensi(Ui.Db)
                 l.Open() : i.Open() : r.Open()
                 l.SimpanLampiranSpt(New DataTemplate.LampiranSpt, id1770, 5)
                 i.SimpanDetil(New DataTemplate.DetilList With {.JnsTrans = r.GetIdKodeHarta("061"), .Nama = "Rumah", .Ket1 = "2010", .A1 = 500000000, .Ket2 = "Jakarta"}, id1770, 5, "D.4.A")
@@ -100,7 +96,7 @@ Public Class MenuTests
             Dim invalid = CType(f.DataGridView2.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) r("nomor") & " " & r("keterror"))
             Assert.Equal({"3 Jumlah kolom tidak sesuai", "4 Kode Harta tidak terdaftar."}, invalid)
 
-            Using i As New DataAccess.InputList(Db)
+            Using i As New DataAccess.InputList(Ui.Db)
                 i.Open()
                 Dim harta = i.GetListOfDetilHarta(id1770, 5, "D.4.A").Rows(0)
                 Assert.Equal({"061", "Rumah Ma'ruf", "2010", "Jakarta"}, {harta("kdHarta"), harta("nama"), harta("ket1"), harta("ket2")})
@@ -109,7 +105,7 @@ Public Class MenuTests
                 Assert.Equal({"043", "Mobil", "2014", "B 1234 CD"}, {harta("kdHarta"), harta("nama"), harta("ket1"), harta("ket2")})
                 Assert.Equal(150000000.0, i.GetHeader(id1770S, 8, "D.2.Bs").JmlA1)
             End Using
-            Assert.Equal(2L, TestDb.Scalar(Db, "SELECT COUNT(1) FROM TbDetilList"))
+            Assert.Equal(2L, TestDb.Scalar(Ui.Db, "SELECT COUNT(1) FROM TbDetilList"))
         Finally
             main.Dispose()
             IO.File.Delete(csv)
@@ -170,12 +166,7 @@ Public Class MenuTests
     Sub PhMtSheet()
         Dim main = Ui.StartMain(Ui.Profile(kewajibanPasangan:=3))
         Try
-            Dim buat As New Ui
-            buat.OnForm(Of BuatSpt)(Sub(b)
-                                        b.thPjk.Text = "2015"
-                                        b.RadioButton1.Checked = True
-                                        b.Button1.PerformClick()
-                                    End Sub).Run(Ui.Click(main.MenuBuat))
+            Ui.Buat(main, "2015")
             Dim id = Utility.SESSION_SPT.IdSpt
             main.MenuPhMt.PerformClick()
             Dim f = Child(Of PhMt)(main)
@@ -188,7 +179,7 @@ Public Class MenuTests
 
             ' PTKP for 2015: 36,000,000 twice, and 3,000,000 for marriage and for each of two
             ' dependants; the tax on 419,000,000 by the four brackets, shared 300 to 200.
-            Using l As New DataAccess.LampiranSpt(Db), i As New DataAccess.IndukSpt(Db)
+            Using l As New DataAccess.LampiranSpt(Ui.Db), i As New DataAccess.IndukSpt(Ui.Db)
                 l.Open() : i.Open()
                 Dim t = l.GetLampiranSpt(id, 11)
                 Assert.Equal({500000000.0, 81000000, 419000000, 2500000, 30000000, 42250000, 0, 74750000, 44850000, 29900000},

@@ -7,35 +7,15 @@ Imports OrangPribadi.eSPT
 ''' </summary>
 Public Class ProgramTests
 
-    Private Shared Function Db() As String
-        Return Utility.ACCESS_FILE_PATH
-    End Function
-
-    ' Fills BuatSpt as a user would (the type chosen after the year, so the book years follow it).
-    Private Shared Sub Isi(ByVal f As BuatSpt, ByVal tahun As String, ByVal revisi As String, Optional ByVal jenis1770 As Boolean = True)
-        f.thPjk.Text = tahun
-        f.revNo.Text = revisi
-        If jenis1770 Then f.RadioButton2.Checked = True : f.RadioButton1.Checked = True Else f.RadioButton1.Checked = True : f.RadioButton2.Checked = True
-    End Sub
-
-    Private Shared Function Buat(ByVal main As Main, ByVal tahun As String, ByVal revisi As String) As Ui
-        Dim ui As New Ui
-        ui.OnForm(Of BuatSpt)(Sub(f)
-                                  Isi(f, tahun, revisi)
-                                  f.Button1.PerformClick()
-                              End Sub).Run(Ui.Click(main.MenuBuat))
-        Return ui
-    End Function
-
     <Fact>
     Sub StartBringsDatabaseUpAndLoadsProfile()
         Dim main = Ui.StartMain(Ui.Profile())
         Try
             Assert.True(main.Visible)
             Assert.True(main.IsMdiContainer)
-            Assert.Equal("1.6.0", TestDb.Scalar(Db, "SELECT versi FROM TbUsers"))
-            Assert.Equal(0L, TestDb.Scalar(Db, "SELECT COUNT(MsBk1) + COUNT(ThBk2) FROM TbHeaderSpt"))
-            Assert.Equal("0", TestDb.Scalar(Db, "SELECT dflt_value FROM pragma_table_info('TbIndukSpt') WHERE name = 'Fg_Pph'").ToString().Trim("'"c))
+            Assert.Equal("1.6.0", TestDb.Scalar(Ui.Db, "SELECT versi FROM TbUsers"))
+            Assert.Equal(0L, TestDb.Scalar(Ui.Db, "SELECT COUNT(MsBk1) + COUNT(ThBk2) FROM TbHeaderSpt"))
+            Assert.Equal("0", TestDb.Scalar(Ui.Db, "SELECT dflt_value FROM pragma_table_info('TbIndukSpt') WHERE name = 'Fg_Pph'").ToString().Trim("'"c))
             Assert.Equal("Budi Santoso", Utility.PROFILE_WP.nama)
             Assert.False(main.MenuIsiSpt.Enabled)
         Finally
@@ -47,27 +27,27 @@ Public Class ProgramTests
     Sub CreateReturnAndItsChecks()
         Dim main = Ui.StartMain(Ui.Profile(kewajibanPasangan:=3))
         Try
-            Assert.Equal({"SPT berhasil dibuat !"}, Buat(main, "2016", "0").Messages)
+            Assert.Equal({"SPT berhasil dibuat !"}, Ui.Buat(main, "2016", "0").Messages)
             Assert.True(main.MenuIsiSpt.Enabled)
-            Dim id = CStr(TestDb.Scalar(Db, "SELECT IdSpt FROM TbHeaderSpt WHERE ThnPjk = 2016 AND RevNo = 0 AND JnsSpt = 0 AND MsBk1 = 1 AND ThBk2 = 2016"))
+            Dim id = CStr(TestDb.Scalar(Ui.Db, "SELECT IdSpt FROM TbHeaderSpt WHERE ThnPjk = 2016 AND RevNo = 0 AND JnsSpt = 0 AND MsBk1 = 1 AND ThBk2 = 2016"))
             Assert.Equal(id, Utility.SESSION_SPT.IdSpt)
-            Assert.Equal("Budi Santoso", TestDb.Scalar(Db, "SELECT A2 FROM TbIndukSpt WHERE IdSpt = " & id))
-            Assert.Equal(1.0, TestDb.Scalar(Db, "SELECT A9 FROM TbIndukSpt WHERE IdSpt = " & id))
+            Assert.Equal("Budi Santoso", TestDb.Scalar(Ui.Db, "SELECT A2 FROM TbIndukSpt WHERE IdSpt = " & id))
+            Assert.Equal(1.0, TestDb.Scalar(Ui.Db, "SELECT A9 FROM TbIndukSpt WHERE IdSpt = " & id))
 
-            Dim ui As New Ui
-            ui.OnForm(Of BuatSpt)(Sub(f)
-                                      Isi(f, "2016", "0")
+            Dim u As New Ui
+            u.OnForm(Of BuatSpt)(Sub(f)
+                                      Ui.Isi(f, "2016", "0")
                                       f.thPjk.Text = "2017"
                                       f.Button1.PerformClick()
-                                      Isi(f, "2016", "0")
+                                      Ui.Isi(f, "2016", "0")
                                       f.Button1.PerformClick()
-                                      Isi(f, "2016", "2")
+                                      Ui.Isi(f, "2016", "2")
                                       f.Button1.PerformClick()
                                       f.Close()
                                   End Sub).Run(Ui.Click(main.MenuBuat))
-            Assert.Equal({"Tahun Pajak tidak sesuai dengan Awal Tahun Buku", "SPT untuk tahun pajak tersebut sudah pernah dibuat !", "SPT pembetulan ke-1 belum pernah dibuat !"}, ui.Messages)
-            Assert.Equal(1L, TestDb.Scalar(Db, "SELECT COUNT(1) FROM TbHeaderSpt"))
-            Assert.Equal(1L, TestDb.Scalar(Db, "SELECT COUNT(1) FROM TbIndukSpt"))
+            Assert.Equal({"Tahun Pajak tidak sesuai dengan Awal Tahun Buku", "SPT untuk tahun pajak tersebut sudah pernah dibuat !", "SPT pembetulan ke-1 belum pernah dibuat !"}, u.Messages)
+            Assert.Equal(1L, TestDb.Scalar(Ui.Db, "SELECT COUNT(1) FROM TbHeaderSpt"))
+            Assert.Equal(1L, TestDb.Scalar(Ui.Db, "SELECT COUNT(1) FROM TbIndukSpt"))
         Finally
             main.Dispose()
         End Try
@@ -77,21 +57,21 @@ Public Class ProgramTests
     Sub CreateRevisionCopiesThePreviousOne()
         Dim main = Ui.StartMain(Ui.Profile())
         Try
-            Buat(main, "2016", "0")
+            Ui.Buat(main, "2016", "0")
             Dim id0 = Utility.SESSION_SPT.IdSpt
-            Using k As New DataAccess.LampiranKkp(Db), l As New DataAccess.LampiranSpt(Db), i As New DataAccess.InputList(Db)
+            Using k As New DataAccess.LampiranKkp(Ui.Db), l As New DataAccess.LampiranSpt(Ui.Db), i As New DataAccess.InputList(Ui.Db)
                 k.Open() : l.Open() : i.Open()
                 k.SimpanLampiranKkp(New DataTemplate.LampiranKkp With {.Attribute3 = 30}, id0)
                 l.SimpanLampiranSpt(New DataTemplate.LampiranSpt With {.Attribute31 = 5000}, id0, 5)
                 i.SimpanDetil(New DataTemplate.DetilList With {.Nama = "Rumah", .JnsTrans = "20", .A1 = 900}, id0, 5, "D.4.A")
             End Using
-            Assert.Equal({"SPT berhasil dibuat !"}, Buat(main, "2016", "1").Messages)
+            Assert.Equal({"SPT berhasil dibuat !"}, Ui.Buat(main, "2016", "1").Messages)
             Dim id1 = Utility.SESSION_SPT.IdSpt
             Assert.NotEqual(id0, id1)
-            Assert.Equal("012345678901000", TestDb.Scalar(Db, "SELECT A1 FROM TbIndukSpt WHERE IdSpt = " & id1))
-            Assert.Equal(30.0, TestDb.Scalar(Db, "SELECT A3 FROM TbLampiranKkp WHERE IdSpt = " & id1))
-            Assert.Equal(5000.0, TestDb.Scalar(Db, "SELECT A31 FROM TbLampiranSpt WHERE IdFormulir = 5 AND IdSpt = " & id1))
-            Using i As New DataAccess.InputList(Db)
+            Assert.Equal("012345678901000", TestDb.Scalar(Ui.Db, "SELECT A1 FROM TbIndukSpt WHERE IdSpt = " & id1))
+            Assert.Equal(30.0, TestDb.Scalar(Ui.Db, "SELECT A3 FROM TbLampiranKkp WHERE IdSpt = " & id1))
+            Assert.Equal(5000.0, TestDb.Scalar(Ui.Db, "SELECT A31 FROM TbLampiranSpt WHERE IdFormulir = 5 AND IdSpt = " & id1))
+            Using i As New DataAccess.InputList(Ui.Db)
                 i.Open()
                 Assert.Equal(900.0, i.GetHeader(id1, 5, "D.4.A").JmlA1)
                 Assert.Equal("Rumah", i.GetListOfDetil(id1, 5, "D.4.A").Rows(0)("nama"))
@@ -106,13 +86,13 @@ Public Class ProgramTests
     Sub OpenDeleteAndCompact()
         Dim main = Ui.StartMain(Ui.Profile())
         Try
-            Buat(main, "2015", "0")
-            Buat(main, "2015", "1")
+            Ui.Buat(main, "2015", "0")
+            Ui.Buat(main, "2015", "1")
             Utility.SESSION_SPT = Nothing
             main.DisableMenuSpt()
 
-            Dim ui As New Ui
-            ui.OnForm(Of BukaSpt)(Sub(f)
+            Dim u As New Ui
+            u.OnForm(Of BukaSpt)(Sub(f)
                                       f.DataGridView1.Rows(0).Selected = True
                                       f.Button1.PerformClick()
                                   End Sub).Run(Ui.Click(main.MenuBuka))
@@ -122,28 +102,28 @@ Public Class ProgramTests
             main.MenuInduk.PerformClick()
             Assert.Single(main.MdiChildren)
 
-            ui = New Ui
-            ui.OnForm(Of HapusSpt)(Sub(f)
+            u = New Ui
+            u.OnForm(Of HapusSpt)(Sub(f)
                                        f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells("no")
                                        f.Button1.PerformClick()
                                        f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells("no")
                                        f.Button1.PerformClick()
                                        f.Close()
                                    End Sub).Run(Ui.Click(main.MenuHapus))
-            Assert.Equal({"Data SPT bukan versi terakhir.", "Data SPT berhasil dihapus."}, ui.Messages)
-            Assert.Equal(1L, TestDb.Scalar(Db, "SELECT COUNT(1) FROM TbHeaderSpt WHERE FgDelete = 1 AND RevNo = 1"))
-            Assert.Equal(0L, TestDb.Scalar(Db, "SELECT COUNT(1) FROM TbHeaderSpt WHERE FgDelete = 1 AND RevNo = 0"))
+            Assert.Equal({"Data SPT bukan versi terakhir.", "Data SPT berhasil dihapus."}, u.Messages)
+            Assert.Equal(1L, TestDb.Scalar(Ui.Db, "SELECT COUNT(1) FROM TbHeaderSpt WHERE FgDelete = 1 AND RevNo = 1"))
+            Assert.Equal(0L, TestDb.Scalar(Ui.Db, "SELECT COUNT(1) FROM TbHeaderSpt WHERE FgDelete = 1 AND RevNo = 0"))
             Assert.Empty(main.MdiChildren)
             Assert.False(main.MenuIsiSpt.Enabled)
             Assert.Null(Utility.SESSION_SPT)
 
-            Dim file = Db()
-            ui = New Ui
-            ui.OnForm(Of Compact)(Sub(f)
+            Dim file = Ui.Db()
+            u = New Ui
+            u.OnForm(Of Compact)(Sub(f)
                                       f.Button2.PerformClick()
                                       f.Close()
                                   End Sub).Run(Ui.Click(main.MenuCompact))
-            Assert.Equal({"Database sudah di compact."}, ui.Messages)
+            Assert.Equal({"Database sudah di compact."}, u.Messages)
             Dim compacted = file.Replace("Database.accdb", "Database_NEW.accdb")
             Assert.Equal(2L, TestDb.Scalar(compacted, "SELECT COUNT(1) FROM TbHeaderSpt"))
             Assert.True(IO.File.Exists(file.Replace("Database.accdb", "Database_OLD.accdb")))

@@ -6,13 +6,7 @@ Imports Mono.Data.Sqlite
 ''' </summary>
 Public Module TestDb
     Public Function Create(Optional ByVal upToDate As Boolean = True) As String
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
-        Using conn As New SqliteConnection("Data Source=" & file)
-            conn.Open()
-            Using cmd As New SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Schema.sql")), conn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        Dim file As String = FromSchema(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Schema.sql"))
         If upToDate Then
             Using u As New DataAccess.Users(file)
                 u.Open()
@@ -22,6 +16,20 @@ Public Module TestDb
                 u.Close()
             End Using
         End If
+        Return file
+    End Function
+
+    ''' <summary>
+    ''' A new SQLite file made from a schema file.
+    ''' </summary>
+    Public Function FromSchema(ByVal schema As String) As String
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
+        Using conn As New SqliteConnection("Data Source=" & file)
+            conn.Open()
+            Using cmd As New SqliteCommand(IO.File.ReadAllText(schema), conn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
         Return file
     End Function
 

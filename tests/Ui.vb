@@ -86,4 +86,30 @@ Public Class Ui
     Public Shared Function Click(ByVal item As ToolStripMenuItem) As Action
         Return Sub() item.PerformClick()
     End Function
+
+    Public Shared Function Db() As String
+        Return Utility.ACCESS_FILE_PATH
+    End Function
+
+    ''' <summary>
+    ''' Fills BuatSpt as a user would (the type chosen after the year, so the book years follow it).
+    ''' </summary>
+    Public Shared Sub Isi(ByVal f As BuatSpt, ByVal tahun As String, ByVal revisi As String)
+        f.thPjk.Text = tahun
+        f.revNo.Text = revisi
+        f.RadioButton2.Checked = True
+        f.RadioButton1.Checked = True
+    End Sub
+
+    ''' <summary>
+    ''' Makes a 1770 return through BuatSpt from Main's menu; gives the Ui that answered it.
+    ''' </summary>
+    Public Shared Function Buat(ByVal main As Main, ByVal tahun As String, Optional ByVal revisi As String = "0") As Ui
+        Dim ui As New Ui
+        ui.OnForm(Of BuatSpt)(Sub(f)
+                                  Isi(f, tahun, revisi)
+                                  f.Button1.PerformClick()
+                              End Sub).Run(Click(main.MenuBuat))
+        Return ui
+    End Function
 End Class

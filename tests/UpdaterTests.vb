@@ -49,14 +49,7 @@ Public Class UpdaterTests
     End Function
 
     Private Shared Function NewDb(<CallerFilePath> Optional ByVal here As String = "") As String
-        Dim db = IO.Path.Combine(IO.Path.GetTempPath(), "pph23-" & Guid.NewGuid().ToString("N") & ".db")
-        Dim schema = IO.Path.Combine(IO.Path.GetDirectoryName(here), "..", "stubs", "pph23", "schema.sql")
-        Using conn As New SqliteConnection("Data Source=" & db), cmd = conn.CreateCommand()
-            conn.Open()
-            cmd.CommandText = IO.File.ReadAllText(schema)
-            cmd.ExecuteNonQuery()
-        End Using
-        Return db
+        Return TestDb.FromSchema(IO.Path.Combine(IO.Path.GetDirectoryName(here), "..", "stubs", "pph23", "schema.sql"))
     End Function
 
     Private Shared Function ReadRows(ByVal db As String) As List(Of String())

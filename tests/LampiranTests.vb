@@ -22,7 +22,7 @@ Public Class LampiranTests
         Dim dimuat As String = Nothing
         For n = 0 To 2
             Dim k = n
-            If k = 2 Then grid.ClearSelection() : grid.Rows(1).Selected = True
+            If k = 2 Then Tests.Ui.ClickRow(grid, 1)
             Dim ui As New Ui
             ui.OnForm(Of T)(Sub(f)
                                 If k = 2 Then dimuat = String.Join("|", From c In f.Controls.Cast(Of Control)() Where Not TypeOf c Is Label AndAlso Not TypeOf c Is Button Order By c.TabIndex Select c.Text)
@@ -30,8 +30,7 @@ Public Class LampiranTests
                                 CType(f.Controls("Button1"), Button).PerformClick()
                             End Sub).Run(AddressOf If(k < 2, tambah, ubah).PerformClick)
         Next
-        grid.ClearSelection()
-        grid.Rows(0).Selected = True
+        Ui.ClickRow(grid, 0)
         Dim del As New Ui With {.Answer = DialogResult.Yes}
         del.Run(AddressOf hapus.PerformClick)
         Assert.Equal({"Anda yakin menghapus data diatas ?", "Data berhasil dihapus."}, del.Messages)

@@ -54,7 +54,7 @@ Public Class MenuTests
             Dim expected = {({"120150.csv", header, "2015;0;043;Mobil;2014;150000000;B 1234 CD"}),
                             ({"020160.csv", header, "2016;0;061;Rumah;2010;500000000;Jakarta"})}
             For r As Integer = 0 To 1
-                f.DataGridView1.CurrentCell = f.DataGridView1.Rows(r).Cells("no")
+                Tests.Ui.ClickRow(f.DataGridView1, r)
                 Dim ui = OnDialog(Of FolderBrowserDialog)(New Ui, Sub(d) d.SelectedPath = dir)
                 ui.Run(Sub()
                            f.Button4.PerformClick()
@@ -137,7 +137,7 @@ Public Class MenuTests
             ' Each main page is drawn with the mark in its revision box.
             Dim kotak = {Rectangle.Empty, New Rectangle(656, 91, 18, 13), New Rectangle(596, 129, 18, 13)}
             For r As Integer = 1 To 2
-                f.DataGridView1.CurrentCell = f.DataGridView1.Rows(r).Cells("thnPjk")
+                Tests.Ui.ClickRow(f.DataGridView1, r)
                 Dim ui As New Ui
                 ui.Run(Sub() f.Button1.PerformClick())
                 Assert.Empty(ui.Messages)
@@ -147,7 +147,7 @@ Public Class MenuTests
             Next
             Assert.Equal(2, main.MdiChildren.OfType(Of MyPrintPreviewDialog)().Count())
 
-            f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells("thnPjk")
+            Ui.ClickRow(f.DataGridView1, 0)
             Dim refused As New Ui
             refused.Run(Sub() f.Button1.PerformClick())
             Assert.Equal({"UNDER CONSTRUCTION !"}, refused.Messages)

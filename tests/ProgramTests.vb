@@ -93,7 +93,7 @@ Public Class ProgramTests
 
             Dim u As New Ui
             u.OnForm(Of BukaSpt)(Sub(f)
-                                      f.DataGridView1.Rows(0).Selected = True
+                                      Ui.ClickRow(f.DataGridView1, 0)
                                       f.Button1.PerformClick()
                                   End Sub).Run(Ui.Click(main.MenuBuka))
             Assert.Equal(0, Utility.SESSION_SPT.RevNo)
@@ -104,9 +104,9 @@ Public Class ProgramTests
 
             u = New Ui
             u.OnForm(Of HapusSpt)(Sub(f)
-                                       f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells("no")
+                                       Ui.ClickRow(f.DataGridView1, 0)
                                        f.Button1.PerformClick()
-                                       f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells("no")
+                                       Ui.ClickRow(f.DataGridView1, 1)
                                        f.Button1.PerformClick()
                                        f.Close()
                                    End Sub).Run(Ui.Click(main.MenuHapus))

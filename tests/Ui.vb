@@ -87,6 +87,18 @@ Public Class Ui
         Return Sub() item.PerformClick()
     End Function
 
+    ''' <summary>
+    ''' Clicks a row of a grid with the mouse, on its first visible cell.
+    ''' </summary>
+    Public Shared Sub ClickRow(ByVal grid As DataGridView, ByVal row As Integer)
+        Dim cell = grid.Rows(row).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+        Dim r = grid.GetCellDisplayRectangle(cell.ColumnIndex, row, False)
+        Dim args As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+        For Each name In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {args})
+        Next
+    End Sub
+
     Public Shared Function Db() As String
         Return Utility.ACCESS_FILE_PATH
     End Function

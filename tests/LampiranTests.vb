@@ -50,7 +50,14 @@ Public Class LampiranTests
     Sub LampiranIIFollowsItsEntries()
         Dim main As Main = Nothing
         Try
-            Dim l2 = Buka(Of L2)(Function(m) m.MenuL2, main)
+            ' An Induk shown first gives way to the list, so that it can't save over the credits.
+            Dim lama As SPT_1770.Induk = Nothing
+            Dim l2 = Buka(Of L2)(Function(m)
+                                     m.MenuInduk.PerformClick()
+                                     lama = m.MdiChildren.OfType(Of SPT_1770.Induk)().Single()
+                                     Return m.MenuL2
+                                 End Function, main)
+            Assert.True(lama.IsDisposed)
             Dim dimuat = Kelola(Of InputD2A)(l2.Button1, l2.Button2, l2.Button3, l2.DataGridView1,
                 Sub(f, n)
                     If n < 2 Then f.nama.Text = "PT Satu " & n : f.npwp.Text = "02987654321000" & n : f.nomor.Text = "B-" & n : f.tanggal.Value = New Date(2016, 3, 15 + n) : f.jnstrans.Text = "23"
@@ -61,6 +68,14 @@ Public Class LampiranTests
             Assert.Equal("1|3000000.0", TestDb.Scalar(Ui.Db, "SELECT JmlBp || '|' || JmlA3 FROM TbHeaderList WHERE KdForm = 'D.2.A'"))
             ' Nothing is due before the credits, so the 3,000,000 credited is overpaid.
             Assert.Equal("3000000.0|0.0|1.0|3000000.0|3000000.0|1.0", Induk("A32 || '|' || A33 || '|' || A34 || '|' || A35 || '|' || A42 || '|' || A40"))
+
+            main.MenuInduk.PerformClick()
+            Dim baru = main.MdiChildren.OfType(Of SPT_1770.Induk)().Single()
+            Assert.Equal("3,000,000", baru.I32.Text)
+            Dim simpan As New Ui
+            simpan.Run(Sub() baru.Button4.PerformClick())
+            Assert.Equal({"Data berhasil disimpan"}, simpan.Messages)
+            Assert.Equal(3000000.0, Induk("A32"))
         Finally
             main.Dispose()
         End Try

@@ -50,7 +50,14 @@ Public Class Main
         MenuIsiSpt.Enabled = (SESSION_SPT.JenisSPT = JenisSPT.SPT17700115)
     End Sub
 
+    ''' <summary>
+    ''' Shows one screen at a time: a screen left open behind another would save what it read
+    ''' over what the other wrote. The open return's title stays.
+    ''' </summary>
     Private Sub TampilkanAnak(ByVal child As Form)
+        Dim judul = Me.Text
+        BersihkanTampilanUtama()
+        Me.Text = judul
         child.MdiParent = Me
         child.Show()
     End Sub

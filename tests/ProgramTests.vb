@@ -124,11 +124,10 @@ Public Class ProgramTests
                                       f.Close()
                                   End Sub).Run(Ui.Click(main.MenuCompact))
             Assert.Equal({"Database sudah di compact."}, u.Messages)
-            Dim compacted = file.Replace("Database.accdb", "Database_NEW.accdb")
-            Assert.Equal(2L, TestDb.Scalar(compacted, "SELECT COUNT(1) FROM TbHeaderSpt"))
+            ' The compacted copy takes the database's name, beside the old one.
+            Assert.Equal(2L, TestDb.Scalar(file, "SELECT COUNT(1) FROM TbHeaderSpt"))
             Assert.True(IO.File.Exists(file.Replace("Database.accdb", "Database_OLD.accdb")))
-            Assert.False(IO.File.Exists(file))
-            IO.File.Delete(compacted)
+            Assert.False(IO.File.Exists(file.Replace("Database.accdb", "Database_NEW.accdb")))
             IO.File.Delete(file.Replace("Database.accdb", "Database_OLD.accdb"))
         Finally
             main.Dispose()

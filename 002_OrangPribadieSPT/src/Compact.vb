@@ -56,9 +56,10 @@ Public Class Compact
 
                 ref.CompactDatabaseEspt(ACCESS_FILE_PATH, NEW_ACCESSDB)
 
-                ' RenameFile takes a bare name, so "spt_OLD.accdb" stays in the same folder;
-                ' afterwards no file keeps the selected name.
+                ' RenameFile takes a bare name, so "spt_OLD.accdb" stays in the same folder, and
+                ' the compacted copy then takes the selected name.
                 My.Computer.FileSystem.RenameFile(ACCESS_FILE_PATH, Path.GetFileNameWithoutExtension(ACCESS_FILE_PATH) & "_OLD" & Path.GetExtension(ACCESS_FILE_PATH))
+                My.Computer.FileSystem.RenameFile(NEW_ACCESSDB, Path.GetFileName(ACCESS_FILE_PATH))
 
                 ShowInfo("Database sudah di compact.")
 

@@ -151,7 +151,7 @@ Public Class SuratSetoranPajak
 
         Try
             sqlComm.Connection = koneksi
-            sqlComm.CommandText = "SELECT MIN(FORMAT(ss.TglSsp, 'dd/MM/yyyy')) " & _
+            sqlComm.CommandText = "SELECT FORMAT(MAX(ss.TglSsp), 'dd/MM/yyyy') " & _
                                   "FROM TbSsp ss, TbHeaderSpt dh " & _
                                   "WHERE dh.IdSpt = @id AND dh.FgDelete = 0 AND dh.idspt = ss.idspt GROUP BY ss.idspt"
             sqlComm.Parameters.AddWithValue("@id", idSpt)

@@ -34,9 +34,9 @@ Public Class Ui
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible OrElse Not seen.Add(f) Then Continue For
-            Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim text = MessageText(f)
             If text IsNot Nothing Then
-                Messages.Add(CStr(text.GetValue(f)))
+                Messages.Add(text)
                 f.DialogResult = Answer
             ElseIf steps.ContainsKey(f.GetType()) Then
                 ' Posted, so that the step may open modal windows that a later tick answers.
@@ -45,6 +45,14 @@ Public Class Ui
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' The text of a message box (Mono's keeps it in msgbox_text); Nothing for any other window.
+    ''' </summary>
+    Public Shared Function MessageText(ByVal f As Form) As String
+        Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(field Is Nothing, Nothing, CStr(field.GetValue(f)))
+    End Function
 
     ''' <summary>
     ''' Lets the windows work until the condition holds, ten seconds at most.

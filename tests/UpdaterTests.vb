@@ -37,7 +37,7 @@ Public Class UpdaterTests
         Using form As New MainOdbc(), timer As New Timer() With {.Interval = 100}
             AddHandler timer.Tick,
                 Sub()
-                    Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) IsNot Nothing)
+                    Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) Ui.MessageText(f) IsNot Nothing)
                     If box IsNot Nothing Then title = box.Text : box.Close()
                 End Sub
             form.Show()

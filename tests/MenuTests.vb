@@ -86,11 +86,18 @@ Public Class MenuTests
             ' The file's name typed in the dialog's box; the file read, then its good lines saved.
             Dim namaFile = GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Dim ui = OnDialog(Of OpenFileDialog)(New Ui, Sub(d) CType(namaFile.GetValue(d), ComboBox).Text = csv)
+            ' Each step's worker lets go of the file and the database when it ends.
+            Dim pekerja = GetType(ImporHarta).GetField("ThreadImport", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim langkah As Action(Of Button) = Sub(tombol)
+                                                   Dim sebelum = Ui.OpenFiles()
+                                                   tombol.PerformClick()
+                                                   Ui.WaitUntil(Function() f.Button4.Enabled)
+                                                   CType(pekerja.GetValue(f), Threading.Thread).Join()
+                                                   Assert.DoesNotContain(Ui.OpenFiles().Except(sebelum), Function(s) s.EndsWith(csv) OrElse s.EndsWith("Database.accdb"))
+                                               End Sub
             ui.Run(Sub()
-                       f.Button1.PerformClick()
-                       Ui.WaitUntil(Function() f.Button4.Enabled)
-                       f.Button4.PerformClick()
-                       Ui.WaitUntil(Function() f.Button4.Enabled)
+                       langkah(f.Button1)
+                       langkah(f.Button4)
                    End Sub)
             Assert.Empty(ui.Messages)
             Dim invalid = CType(f.DataGridView2.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) r("nomor") & " " & r("keterror"))

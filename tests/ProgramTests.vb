@@ -43,11 +43,18 @@ Public Class ProgramTests
                                       f.Button1.PerformClick()
                                       Ui.Isi(f, "2016", "2")
                                       f.Button1.PerformClick()
+                                      ' A tax year typed in its box: the book years follow it when the box is left.
+                                      f.revNo.Text = "0"
+                                      f.thPjk.Focus()
+                                      f.thPjk.Text = "2017"
+                                      f.revNo.Focus()
+                                      f.Button1.PerformClick()
                                       f.Close()
                                   End Sub).Run(Ui.Click(main.MenuBuat))
-            Assert.Equal({"Tahun Pajak tidak sesuai dengan Awal Tahun Buku", "SPT untuk tahun pajak tersebut sudah pernah dibuat !", "SPT pembetulan ke-1 belum pernah dibuat !"}, u.Messages)
-            Assert.Equal(1L, TestDb.Scalar(Ui.Db, "SELECT COUNT(1) FROM TbHeaderSpt"))
-            Assert.Equal(1L, TestDb.Scalar(Ui.Db, "SELECT COUNT(1) FROM TbIndukSpt"))
+            Assert.Equal({"Tahun Pajak tidak sesuai dengan Awal Tahun Buku", "SPT untuk tahun pajak tersebut sudah pernah dibuat !", "SPT pembetulan ke-1 belum pernah dibuat !", "SPT berhasil dibuat !"}, u.Messages)
+            Assert.Equal(1L, TestDb.Scalar(Ui.Db, "SELECT COUNT(1) FROM TbHeaderSpt WHERE ThnPjk = 2016"))
+            Assert.Equal(1L, TestDb.Scalar(Ui.Db, "SELECT COUNT(1) FROM TbHeaderSpt WHERE ThnPjk = 2017 AND ThBk1 = 2017 AND ThBk2 = 2017"))
+            Assert.Equal(2L, TestDb.Scalar(Ui.Db, "SELECT COUNT(1) FROM TbIndukSpt"))
         Finally
             main.Dispose()
         End Try

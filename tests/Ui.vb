@@ -107,6 +107,21 @@ Public Class Ui
         Next
     End Sub
 
+    ''' <summary>
+    ''' The files this process holds open, as "descriptor target" (Linux lists them in /proc/self/fd).
+    ''' </summary>
+    Public Shared Function OpenFiles() As List(Of String)
+        Dim files As New List(Of String)
+        For Each fd In IO.Directory.GetFiles("/proc/self/fd")
+            Try
+                files.Add(IO.Path.GetFileName(fd) & " " & New Mono.Unix.UnixSymbolicLinkInfo(fd).ContentsPath)
+            Catch ex As Exception
+                ' Closed while listed.
+            End Try
+        Next
+        Return files
+    End Function
+
     Public Shared Function Db() As String
         Return Utility.ACCESS_FILE_PATH
     End Function

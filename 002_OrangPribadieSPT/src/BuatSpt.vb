@@ -15,8 +15,8 @@ Public Class BuatSpt
     End Sub
 
     ''' <summary>
-    ''' The book years are copied from thPjk only when this runs (on load and on a type change).
-    ''' Editing the tax year later does not update them.
+    ''' The book years are copied from thPjk when this runs: on load, on a type change and when
+    ''' the tax year box is left.
     ''' </summary>
     Private Sub EnableDisablePembukuan()
         Try
@@ -215,6 +215,8 @@ Public Class BuatSpt
         Finally
             oHds.Close()
             oHds.Dispose()
+            oInDb.Close()
+            oInDb.Dispose()
         End Try
     End Function
 
@@ -328,6 +330,7 @@ Public Class BuatSpt
         Else
             FgResultCreateNewSpt = False
             FgDoneCreateNewSpt = True
+            ThreadNewSpt = Nothing
 
             Button1.Enabled = True
             Label4.Text = ""
@@ -367,6 +370,7 @@ Public Class BuatSpt
         Catch ex As Exception
             sender.Text = "2014"
         End Try
+        EnableDisablePembukuan()
     End Sub
 
     Private Sub TextBox2_Leave(sender As Object, e As System.EventArgs) Handles revNo.Leave

@@ -213,6 +213,7 @@ Public Class ExporHarta
     Private Sub ThreadExporDataHarta(ByVal Param As ObjParam)
         Dim HdrSpt As New DataAccess.HeaderSpt(ACCESS_FILE_PATH)
         Dim Jml As New DataAccess.InputList(ACCESS_FILE_PATH)
+        Dim sWriter As System.IO.StreamWriter = Nothing
 
         Try
             Me.StatusThread = "Menyimpan data harta..."
@@ -224,7 +225,7 @@ Public Class ExporHarta
             ' The file name is JnsSpt, ThnPjk and RevNo joined with no separator. For example, 1,
             ' 2015 and 0 give "120150.csv". False overwrites an existing file, and Encoding.UTF8
             ' writes a byte-order mark.
-            Dim sWriter As New System.IO.StreamWriter(Param.FolderPath & CStr(myHeader.JnsSpt) & CStr(myHeader.ThnPjk) & CStr(myHeader.RevNo) & ".csv", False, System.Text.Encoding.UTF8)
+            sWriter = New System.IO.StreamWriter(Param.FolderPath & CStr(myHeader.JnsSpt) & CStr(myHeader.ThnPjk) & CStr(myHeader.RevNo) & ".csv", False, System.Text.Encoding.UTF8)
             ' The order of these header fields must match the placeholders in the String.Format
             ' below.
             Dim strLine As String = "Tahun Pajak;Pembetulan;Kode Harta;Jenis Harta;Tahun Perolehan;Harga Perolehan;Keterangan"
@@ -249,6 +250,7 @@ Public Class ExporHarta
             Me.ExThread = ex
             RaiseEvent OnProcessError(Me, New EventArgs)
         Finally
+            If sWriter IsNot Nothing Then sWriter.Close()
             HdrSpt.Close()
             HdrSpt.Dispose()
         End Try

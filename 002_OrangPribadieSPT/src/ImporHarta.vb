@@ -240,8 +240,11 @@ Public Class ImporHarta
             ExThread = ex
             RaiseEvent OnProcessError(Me, New EventArgs())
         Finally
+            If sr IsNot Nothing Then sr.Close()
             hdr.Close()
             hdr.Dispose()
+            rRef.Close()
+            rRef.Dispose()
         End Try
     End Sub
 
@@ -452,6 +455,8 @@ Public Class ImporHarta
         Finally
             InpList.Close()
             InpList.Dispose()
+            LampSpt.Close()
+            LampSpt.Dispose()
         End Try
     End Sub
 End Class

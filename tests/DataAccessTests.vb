@@ -119,6 +119,7 @@ Public Class DataAccessTests
         Dim first = NewSpt(file, 2016, 0, 1)
         Dim other = NewSpt(file, 2016, 0, 7)
         Assert.NotEqual(first, other)
+        Assert.True(h.IsSptExists(2016, 0))
         Assert.True(h.IsSptExists("0", 2016, 0, 7, 2016, 12, 2016))
         Assert.False(h.IsSptExists("0", 2016, 0, 4, 2016, 12, 2016))
         Assert.Equal(7, h.GetHeaderSpt(other).MsBk1)

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Public Class HeaderSpt : Inherits MsAccess
+Partial Public Class HeaderSpt : Inherits MsAccess
     ''' <summary>
     ''' Constructor
     ''' </summary>

@@ -48,6 +48,7 @@ Public MustInherit Class MsAccess
     Protected Overridable Sub Dispose(disposing As Boolean)
         If Not Me.disposedValue Then
             If disposing Then
+                Close()
             End If
         End If
         Me.disposedValue = True

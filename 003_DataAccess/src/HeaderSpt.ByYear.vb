@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 Partial Public Class HeaderSpt
     Inherits MsAccess
 
-    Public Function IsSptExists(th As Integer, rev As Integer) As Object
+    Public Function IsSptExists(th As Integer, rev As Integer) As Boolean
         Dim cmd As New OleDbCommand
         cmd.Connection = koneksi
         cmd.CommandText = "SELECT COUNT(1) FROM TbHeaderSpt WHERE ThnPjk = @th AND RevNo = @rev AND FgDelete = 0"

@@ -112,9 +112,9 @@ Public Class LampiranSpt
 
             If dt.Rows.Count > 0 Then
                 With dt.Rows(0)
-                    frm.Id = CDbl(.Item("idLamp"))
+                    frm.Id = .Item("idLamp")
                     For i As Integer = 1 To 41
-                        frm.setData(i) = .Item("A" & CStr(i))
+                        frm.setData(i) = .Item("A" & i)
                     Next
                 End With
             End If
@@ -149,9 +149,9 @@ Public Class LampiranSpt
 
             If dt.Rows.Count > 0 Then
                 With dt.Rows(0)
-                    frm.Id = CDbl(.Item("idLamp"))
+                    frm.Id = .Item("idLamp")
                     For i As Integer = 1 To 41
-                        frm.setData(i) = .Item("A" & CStr(i))
+                        frm.setData(i) = .Item("A" & i)
                     Next
                 End With
             End If
@@ -296,11 +296,11 @@ Public Class LampiranSpt
 
             sqlcomm.CommandText = "INSERT INTO TbLampiranSpt (IdSpt, IdFormulir"
             For i As Integer = 1 To 41
-                sqlcomm.CommandText &= ", A" & CStr(i)
+                sqlcomm.CommandText &= ", A" & i
             Next
             sqlcomm.CommandText &= ") SELECT @idTujuan, IdFormulir"
             For i As Integer = 1 To 41
-                sqlcomm.CommandText &= ", A" & CStr(i)
+                sqlcomm.CommandText &= ", A" & i
             Next
             sqlcomm.CommandText &= " FROM TbLampiranSpt WHERE IdSpt = @id"
 

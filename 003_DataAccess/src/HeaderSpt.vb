@@ -82,10 +82,7 @@ Partial Public Class HeaderSpt : Inherits MsAccess
         End Try
     End Function
 
-    ''' <summary>
-    ''' No return type is declared, so the Boolean comes back as Object.
-    ''' </summary>
-    Public Function IsSptExists(ByVal jnsSpt As String, ByVal th As Integer, ByVal rev As Integer, ByVal ms1 As Integer, ByVal th1 As Integer, ByVal ms2 As Integer, ByVal th2 As Integer)
+    Public Function IsSptExists(ByVal jnsSpt As String, ByVal th As Integer, ByVal rev As Integer, ByVal ms1 As Integer, ByVal th1 As Integer, ByVal ms2 As Integer, ByVal th2 As Integer) As Boolean
         Dim cmd As New OleDbCommand
         cmd.Connection = koneksi
         cmd.CommandText = "SELECT COUNT(1) FROM TbHeaderSpt WHERE JnsSpt = @jnsSpt AND ThnPjk = @th AND RevNo = @rev AND FgDelete = 0 AND MsBk1 = ms1 AND ThBk1 = th1 AND MsBk2 = ms2 AND ThBk2 = th2"

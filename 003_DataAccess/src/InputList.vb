@@ -124,14 +124,12 @@ Public Class InputList
     Public Sub SimpanDetil(f As DetilList, IdSpt As String, IdForm As String, KdForm As String)
         Dim cmd As New OleDbCommand
         Dim h As HeaderList
-        Dim aa As Boolean
 
         Try
             cmd.Connection = Me.koneksi
 
             'Check header exist or not
-            aa = IsHeaderExist(IdSpt, IdForm, KdForm)
-            If aa Then
+            If IsHeaderExist(IdSpt, IdForm, KdForm) Then
                 h = GetHeader(IdSpt, IdForm, KdForm)
             Else
                 ' The new header starts with a count and totals of zero. UpdateHeader fills them
@@ -261,7 +259,7 @@ Public Class InputList
         ' Uses its own LampiranSpt object on ACCESS_FILE_PATH. The Finally block always closes and
         ' disposes it.
         Dim spt As New LampiranSpt(ACCESS_FILE_PATH)
-        Dim l As New DataTemplate.LampiranSpt
+        Dim l As DataTemplate.LampiranSpt
         Dim cmd As New OleDbCommand
 
         Try

@@ -148,7 +148,6 @@ Public Class LampiranKkp
 
         Try
             cmd.Connection = Me.koneksi
-            cmd.Connection = Me.koneksi
             cmd.CommandText = "INSERT INTO TbLampiranKkp (IdSpt, A1, A2, A3, A4, A5, A6, A7, A8, A9, A10, A11)" +
                               " SELECT @idTujuan, A1, A2, A3, A4, A5, A6, A7, A8, A9, A10, A11" +
                               " FROM TbLampiranKkp WHERE IdSpt = @idSpt"

@@ -89,7 +89,7 @@ Public Class SuratSetoranPajak
             sqlComm.CommandText = "INSERT INTO TbSsp (IdSpt, TglSsp, Kap, Kjs, Jumlah, Ntpn) VALUES " & _
                                   "(@idSpt, @tglssp, @kap, @kjs, @jumlah, @ntpn)"
             sqlComm.Parameters.AddWithValue("@idSpt", idSpt)
-            sqlComm.Parameters.AddWithValue("@tglspt", ssp.TglSsp)
+            sqlComm.Parameters.AddWithValue("@tglssp", ssp.TglSsp)
             sqlComm.Parameters.AddWithValue("@kap", ssp.Kap)
             sqlComm.Parameters.AddWithValue("@kjs", ssp.Kjs)
             sqlComm.Parameters.AddWithValue("@jumlah", ssp.Jumlah)
@@ -108,7 +108,7 @@ Public Class SuratSetoranPajak
             sqlComm.CommandText = "UPDATE TbSsp SET TglSsp = @tglssp, Kap = @kap, Kjs = @kjs, Jumlah = @jumlah, Ntpn = @ntpn " & _
                                   "WHERE IdSsp = @id"
 
-            sqlComm.Parameters.AddWithValue("@tglspt", ssp.TglSsp)
+            sqlComm.Parameters.AddWithValue("@tglssp", ssp.TglSsp)
             sqlComm.Parameters.AddWithValue("@kap", ssp.Kap)
             sqlComm.Parameters.AddWithValue("@kjs", ssp.Kjs)
             sqlComm.Parameters.AddWithValue("@jumlah", ssp.Jumlah)

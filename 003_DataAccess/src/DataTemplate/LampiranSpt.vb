@@ -10,7 +10,7 @@ Public Class LampiranSpt
     Property Id As Integer = -1
     Property IdSpt As String
     Property IdFormulir As Integer
-    Property NamaFromulir As String
+    Property NamaFormulir As String
     Property Attribute1 As Double = 0
     Property Attribute2 As Double = 0
     Property Attribute3 As Double = 0

@@ -44,11 +44,7 @@ End Class 'DetilList
 
 Public Class HeaderList
 
-    ''' <summary>
-    ''' The Integer -1 becomes the string "-1" implicitly, which compiles only with Option
-    ''' Strict Off.
-    ''' </summary>
-    Public Id As String = -1
+    Public Id As String = "-1"
     Public IdLampiran As String
     Public KdForm As String
     Public JmlBp As Integer

@@ -3,11 +3,10 @@ Public Class BuatSpt
     Private ThreadNewSpt As Threading.Thread
     Private FgDoneCreateNewSpt As Boolean
     Private FgResultCreateNewSpt As Boolean
-    Private ExCreateCsv As Exception
+    Private ExCreateNewSpt As Exception
 
     Private Sub BuatSPT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Subtracting from the string converts it to a number, so in 2024 this shows "2023".
-        thPjk.Text = Now.Year.ToString - 1
+        thPjk.Text = (Now.Year - 1).ToString
         revNo.Text = "0"
         Label4.Text = ""
 
@@ -138,7 +137,7 @@ Public Class BuatSpt
                         varBulanAwal, varTahunAwal, _
                         varBulanAkhir, varTahunAkhir)
 
-                    If oHdrAwal.JnsSpt = 0 And RadioButton2.Checked Then
+                    If oHdrAwal.JnsSpt = JenisSPT.SPT17700115 And RadioButton2.Checked Then
                         ShowWarning("Jenis SPT pada SPT pembetulan ke-" & revNo.Text - 1 & " berbeda dengan pembetulan saat ini !")
                         Return False
                     End If
@@ -175,8 +174,7 @@ Public Class BuatSpt
                 ThreadNewSpt.Start(objParam)
                 '---------------------------------------------------
             Else
-                Dim oInDt As DataTemplate.IndukSpt
-                oInDt = New DataTemplate.IndukSpt
+                Dim oInDt As New DataTemplate.IndukSpt
                 oInDt.Attribute1 = PROFILE_WP.npwp
                 oInDt.Attribute2 = PROFILE_WP.nama
                 oInDt.Attribute3 = PROFILE_WP.usaha
@@ -203,7 +201,7 @@ Public Class BuatSpt
             ' For a revision, the session is set while the copy is still running.
             Utility.SESSION_SPT = New ClassSessionSPT
             SESSION_SPT.IdSpt = oHdrTujuan.Id
-            SESSION_SPT.JenisSPT = CType(If(RadioButton1.Checked, 0, 1), Utility.JenisSPT)
+            SESSION_SPT.JenisSPT = If(RadioButton1.Checked, JenisSPT.SPT17700115, JenisSPT.SPT1770S0115)
             SESSION_SPT.ThPjk = thPjk.Text
             SESSION_SPT.RevNo = revNo.Text
             SESSION_SPT.Ms1 = varBulanAwal
@@ -271,7 +269,7 @@ Public Class BuatSpt
         Catch ex As Exception
             ' The exception is stored before the event is raised, so the UI-side handler can show
             ' it.
-            ExCreateCsv = ex
+            ExCreateNewSpt = ex
             RaiseEvent OnProcessError(Me, New EventArgs)
         Finally
             oInDb.Close()
@@ -335,14 +333,14 @@ Public Class BuatSpt
             Button1.Enabled = True
             Label4.Text = ""
 
-            ShowError(ExCreateCsv)
+            ShowError(ExCreateNewSpt)
         End If
     End Sub
 
     ''' <summary>
     ''' Enter acts like Tab, and marking the key as handled keeps it out of the box.
     ''' </summary>
-    Private Sub TextBox1_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles thPjk.KeyPress
+    Private Sub thPjk_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles thPjk.KeyPress
         NumberOnly(e)
 
         If e.KeyChar = Chr(13) Then
@@ -351,7 +349,7 @@ Public Class BuatSpt
         End If
     End Sub
 
-    Private Sub TextBox2_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles revNo.KeyPress
+    Private Sub revNo_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles revNo.KeyPress
         NumberOnly(e)
 
         If e.KeyChar = Chr(13) Then
@@ -360,7 +358,7 @@ Public Class BuatSpt
         End If
     End Sub
 
-    Private Sub TextBox1_Leave(sender As Object, e As System.EventArgs) Handles thPjk.Leave
+    Private Sub thPjk_Leave(sender As Object, e As System.EventArgs) Handles thPjk.Leave
         Try
             ' The lowest accepted year is 2014: "2010", an empty box or non-numeric text becomes
             ' "2014".
@@ -373,7 +371,7 @@ Public Class BuatSpt
         EnableDisablePembukuan()
     End Sub
 
-    Private Sub TextBox2_Leave(sender As Object, e As System.EventArgs) Handles revNo.Leave
+    Private Sub revNo_Leave(sender As Object, e As System.EventArgs) Handles revNo.Leave
         Try
             ' Negative or non-numeric input becomes "0".
             If CInt(sender.Text) < 0 Then

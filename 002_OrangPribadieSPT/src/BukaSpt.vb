@@ -42,9 +42,9 @@ Public Class BukaSpt
                 dt.Rows(i).Item("no") = i + 1
                 ' 0 and 1 map to 1770 and 1770 S, and any other value shows as 1770 SS.
                 Select Case dt.Rows(i).Item("jnsspt")
-                    Case 0 ' 1770
+                    Case JenisSPT.SPT17700115
                         dt.Rows(i).Item("jnsSptString") = "1770"
-                    Case 1 ' 1770S
+                    Case JenisSPT.SPT1770S0115
                         dt.Rows(i).Item("jnsSptString") = "1770 S"
                     Case Else ' 1770SS
                         dt.Rows(i).Item("jnsSptString") = "1770 SS"

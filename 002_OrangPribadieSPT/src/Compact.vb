@@ -46,20 +46,20 @@ Public Class Compact
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Using ref As New Referensi(ACCESS_FILE_PATH)
 
-            Dim NEW_ACCESSDB As String
+            Dim newDbPath As String
 
             Try
                 ' For "C:\data\spt.accdb" this gives "C:\data\spt_NEW.accdb"; compacting writes
                 ' into that copy.
-                NEW_ACCESSDB = Path.GetDirectoryName(ACCESS_FILE_PATH) &
+                newDbPath = Path.GetDirectoryName(ACCESS_FILE_PATH) &
                                 "\" & Path.GetFileNameWithoutExtension(ACCESS_FILE_PATH) & "_NEW" & Path.GetExtension(ACCESS_FILE_PATH)
 
-                ref.CompactDatabaseEspt(ACCESS_FILE_PATH, NEW_ACCESSDB)
+                ref.CompactDatabaseEspt(ACCESS_FILE_PATH, newDbPath)
 
                 ' RenameFile takes a bare name, so "spt_OLD.accdb" stays in the same folder, and
                 ' the compacted copy then takes the selected name.
                 My.Computer.FileSystem.RenameFile(ACCESS_FILE_PATH, Path.GetFileNameWithoutExtension(ACCESS_FILE_PATH) & "_OLD" & Path.GetExtension(ACCESS_FILE_PATH))
-                My.Computer.FileSystem.RenameFile(NEW_ACCESSDB, Path.GetFileName(ACCESS_FILE_PATH))
+                My.Computer.FileSystem.RenameFile(newDbPath, Path.GetFileName(ACCESS_FILE_PATH))
 
                 ShowInfo("Database sudah di compact.")
 

@@ -16,9 +16,9 @@ Public Class ExporHarta
                 MyDt.Rows(y)("no") = y + 1
                 ' Code 0 shows as 1770 and code 1 as 1770 S. Any other value shows as 1770 SS.
                 Select Case MyDt.Rows(y)("jnsspt")
-                    Case 0
+                    Case JenisSPT.SPT17700115
                         MyDt.Rows(y)("jnsSptString") = "1770"
-                    Case 1
+                    Case JenisSPT.SPT1770S0115
                         MyDt.Rows(y)("jnsSptString") = "1770 S"
                     Case Else
                         MyDt.Rows(y)("jnsSptString") = "1770 SS"
@@ -47,20 +47,20 @@ Public Class ExporHarta
     End Sub
 
     Private Sub AmbilDataHarta(ByVal IdSptSelected As String, ByVal JnsSptSelected As JenisSPT)
-        Dim Bstr As New DataAccess.InputList(ACCESS_FILE_PATH)
+        Dim dbList As New DataAccess.InputList(ACCESS_FILE_PATH)
 
         Try
-            Bstr.Open()
+            dbList.Open()
 
             Dim MyTable As DataTable
 
             ' Only these two return types have asset lists. Any other type throws, and CellEnter
             ' reports the error.
             If JnsSptSelected = JenisSPT.SPT17700115 Then
-                MyTable = Bstr.GetListOfDetilHarta(IdSptSelected, 5, "D.4.A")
+                MyTable = dbList.GetListOfDetilHarta(IdSptSelected, 5, "D.4.A")
             ElseIf JnsSptSelected = JenisSPT.SPT1770S0115 Then
                 ' 1770S
-                MyTable = Bstr.GetListOfDetilHarta(IdSptSelected, 8, "D.2.Bs")
+                MyTable = dbList.GetListOfDetilHarta(IdSptSelected, 8, "D.2.Bs")
             Else
                 ' Belum tersedia
                 Throw New Exception("Jenis SPT Tidak Dikenali !")
@@ -72,8 +72,8 @@ Public Class ExporHarta
                 Me.DataGridView2.Rows(0).Selected = True
             End If
         Finally
-            Bstr.Close()
-            Bstr.Dispose()
+            dbList.Close()
+            dbList.Dispose()
         End Try
 
     End Sub
@@ -212,7 +212,6 @@ Public Class ExporHarta
 
     Private Sub ThreadExporDataHarta(ByVal Param As ObjParam)
         Dim HdrSpt As New DataAccess.HeaderSpt(ACCESS_FILE_PATH)
-        Dim Jml As New DataAccess.InputList(ACCESS_FILE_PATH)
         Dim sWriter As System.IO.StreamWriter = Nothing
 
         Try
@@ -225,7 +224,7 @@ Public Class ExporHarta
             ' The file name is JnsSpt, ThnPjk and RevNo joined with no separator. For example, 1,
             ' 2015 and 0 give "120150.csv". False overwrites an existing file, and Encoding.UTF8
             ' writes a byte-order mark.
-            sWriter = New System.IO.StreamWriter(Param.FolderPath & CStr(myHeader.JnsSpt) & CStr(myHeader.ThnPjk) & CStr(myHeader.RevNo) & ".csv", False, System.Text.Encoding.UTF8)
+            sWriter = New System.IO.StreamWriter(Param.FolderPath & myHeader.JnsSpt & myHeader.ThnPjk & myHeader.RevNo & ".csv", False, System.Text.Encoding.UTF8)
             ' The order of these header fields must match the placeholders in the String.Format
             ' below.
             Dim strLine As String = "Tahun Pajak;Pembetulan;Kode Harta;Jenis Harta;Tahun Perolehan;Harga Perolehan;Keterangan"
@@ -233,7 +232,7 @@ Public Class ExporHarta
 
             For Each Row In Param.DtSource.Rows
                 Me.CurrPbValue = Me.CurrPbValue + 1
-                Me.StatusThread = "Menyimpan data harta ke-" & CStr(CurrPbValue)
+                Me.StatusThread = "Menyimpan data harta ke-" & CurrPbValue
 
                 ' Only the first three characters of kdharta are written as the asset code.
                 strLine = String.Format("{0};{1};{2};{3};{4};{5};{6}", myHeader.ThnPjk, myHeader.RevNo, Mid(Row("kdharta"), 1, 3), Row("nama"), Row("ket1"), Row("a1"), Row("ket2"))

@@ -12,42 +12,42 @@ Public Class HapusSpt
     End Sub
 
     Private Sub LoadDataSpt()
-        Dim _hs As New HeaderSpt(ACCESS_FILE_PATH)
-        Dim _dt As New DataTable
+        Dim hdrSpt As New HeaderSpt(ACCESS_FILE_PATH)
+        Dim dt As New DataTable
 
         Try
-            _hs.Open()
+            hdrSpt.Open()
 
-            _dt = _hs.GetListOfHeaderSpt()
-            _dt.Columns.Add("no")
-            _dt.Columns.Add("jnsSptString")
-            _dt.Columns.Add("periodeBuku")
+            dt = hdrSpt.GetListOfHeaderSpt()
+            dt.Columns.Add("no")
+            dt.Columns.Add("jnsSptString")
+            dt.Columns.Add("periodeBuku")
 
-            For i As Integer = 0 To _dt.Rows.Count - 1
-                _dt.Rows(i).Item("no") = i + 1
+            For i As Integer = 0 To dt.Rows.Count - 1
+                dt.Rows(i).Item("no") = i + 1
 
                 ' Any value other than 0 or 1 is shown as 1770 SS.
-                Select Case _dt.Rows(i).Item("jnsspt")
-                    Case 0
-                        _dt.Rows(i).Item("jnsSptString") = "1770"
-                    Case 1
-                        _dt.Rows(i).Item("jnsSptString") = "1770 S"
+                Select Case dt.Rows(i).Item("jnsspt")
+                    Case JenisSPT.SPT17700115
+                        dt.Rows(i).Item("jnsSptString") = "1770"
+                    Case JenisSPT.SPT1770S0115
+                        dt.Rows(i).Item("jnsSptString") = "1770 S"
                     Case Else
-                        _dt.Rows(i).Item("jnsSptString") = "1770 SS"
+                        dt.Rows(i).Item("jnsSptString") = "1770 SS"
                 End Select
 
                 ' Builds "msBk1/thBk1 - msBk2/thBk2" from the hidden columns for display.
-                _dt.Rows(i).Item("periodeBuku") = _dt.Rows(i).Item("msBk1").ToString & "/" & _
-                                                  _dt.Rows(i).Item("thBk1").ToString & " - " & _
-                                                  _dt.Rows(i).Item("msBk2").ToString & "/" & _
-                                                  _dt.Rows(i).Item("thBk2").ToString
+                dt.Rows(i).Item("periodeBuku") = dt.Rows(i).Item("msBk1").ToString & "/" & _
+                                                 dt.Rows(i).Item("thBk1").ToString & " - " & _
+                                                 dt.Rows(i).Item("msBk2").ToString & "/" & _
+                                                 dt.Rows(i).Item("thBk2").ToString
             Next
-            DataGridView1.DataSource = _dt
+            DataGridView1.DataSource = dt
             Button1.Enabled = True
         Finally
-            _dt.Dispose()
-            _hs.Close()
-            _hs.Dispose()
+            dt.Dispose()
+            hdrSpt.Close()
+            hdrSpt.Dispose()
         End Try
     End Sub
 
@@ -58,14 +58,14 @@ Public Class HapusSpt
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
-        Dim _hs As New HeaderSpt(ACCESS_FILE_PATH)
+        Dim hdrSpt As New HeaderSpt(ACCESS_FILE_PATH)
         Try
-            _hs.Open()
+            hdrSpt.Open()
 
             ' Only the latest revision of a return may be deleted; any other selection leaves the
             ' data untouched and only shows a message.
-            If _hs.IsLastSpt(IdSptSelected) Then
-                _hs.HapusHeader(IdSptSelected)
+            If hdrSpt.IsLastSpt(IdSptSelected) Then
+                hdrSpt.HapusHeader(IdSptSelected)
 
                 Threading.Thread.Sleep(1000)
                 LoadDataSpt()
@@ -82,8 +82,8 @@ Public Class HapusSpt
         Catch ex As Exception
             ShowError(ex)
         Finally
-            _hs.Close()
-            _hs.Dispose()
+            hdrSpt.Close()
+            hdrSpt.Dispose()
         End Try
 
 

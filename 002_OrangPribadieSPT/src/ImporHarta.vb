@@ -185,10 +185,10 @@ Public Class ImporHarta
 
                     Dim HdrExist As Boolean = False
                     Dim StrHdr As String = ""
-                    Dim DtHdr As New DataTemplate.HeaderSpt
+                    Dim HdrSpt As New DataTemplate.HeaderSpt
                     ' The file's first two fields must match a return's tax year and revision
                     ' number. The code in the third field is checked only when they do.
-                    ValidasiHeaderSpt(HdrList, spl(0), spl(1), HdrExist, StrHdr, DtHdr)
+                    ValidasiHeaderSpt(HdrList, spl(0), spl(1), HdrExist, StrHdr, HdrSpt)
                     If HdrExist Then
                         Dim RefExist As Boolean = False
                         Dim IdHarta As String = "-1"
@@ -202,9 +202,9 @@ Public Class ImporHarta
                             ValidHarta(5) = spl(4)
                             ValidHarta(6) = spl(5)
                             ValidHarta(7) = spl(6)
-                            ValidHarta(8) = DtHdr.Id
+                            ValidHarta(8) = HdrSpt.Id
                             ValidHarta(9) = IdHarta
-                            ValidHarta(10) = DtHdr.JnsSpt
+                            ValidHarta(10) = HdrSpt.JnsSpt
                             ' The same arrays are reused for every row. Each path sets every slot
                             ' before adding, so no value from an earlier row is carried over.
                             DtValidTmp.Rows.Add(ValidHarta)

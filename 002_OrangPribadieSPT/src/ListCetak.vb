@@ -6,8 +6,6 @@ Imports DataAccess
 Partial Public Class ListCetak
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     Dim DocToPrint As PrintDocument
     Dim tplHdr As DataTemplate.HeaderSpt
     Dim tplPrf As DataTemplate.ProfileWajibPajak

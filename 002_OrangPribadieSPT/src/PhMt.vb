@@ -105,7 +105,6 @@ Public Class PhMt
         Dim db As New LampiranSpt(ACCESS_FILE_PATH)
         Try
             db.Open()
-            db.Open()
             ' Attachment number 11 must match the one used in SimpanData. An Id of -1 means no
             ' stored record, and the fields are then set to zero.
             Tpl = db.GetLampiranSpt(SESSION_SPT.IdSpt, 11)
@@ -360,7 +359,7 @@ Public Class PhMt
     Private Sub HitungPtkp()
         Dim IndexFound As Integer
         Dim PtkpFound As Double
-        Dim JmlTunjangan As Integer
+        Dim JmlTanggungan As Integer
         Dim Tgl As Date
         Date.TryParseExact("01/01/" & DataHeader.ThnPjk, "dd/MM/yyyy", Nothing, DateTimeStyles.None, Tgl)
         ' IndexFound stays 0 when no PTKP period contains 1 January of the tax year, so the first
@@ -374,14 +373,14 @@ Public Class PhMt
         ' Dependants are capped at 3. I18 accepts one character, so the value is at most 9 before
         ' the cap.
         If CInt(FormatPlainNumber(I18.Text)) > 3 Then
-            JmlTunjangan = 3
+            JmlTanggungan = 3
         Else
-            JmlTunjangan = CType(FormatPlainNumber(I18.Text), Integer)
+            JmlTanggungan = CType(FormatPlainNumber(I18.Text), Integer)
         End If
         ' The allowance counts the base Ptkp twice and adds one PtkpTambahan plus one more per
         ' dependant. With Ptkp 10, PtkpTambahan 1 and I18 = 5 (capped to 3), the result is 10 + 10
         ' + 1 + 3 = 24.
-        PtkpFound = LapisanPtkp(IndexFound).Ptkp + LapisanPtkp(IndexFound).Ptkp + LapisanPtkp(IndexFound).PtkpTambahan + (LapisanPtkp(IndexFound).PtkpTambahan * JmlTunjangan)
+        PtkpFound = LapisanPtkp(IndexFound).Ptkp + LapisanPtkp(IndexFound).Ptkp + LapisanPtkp(IndexFound).PtkpTambahan + (LapisanPtkp(IndexFound).PtkpTambahan * JmlTanggungan)
         I19.Text = FormatRupiah(CType(PtkpFound, String))
     End Sub
 
@@ -391,15 +390,15 @@ Public Class PhMt
     ''' </summary>
     Private Sub HitungOtomatis()
         '=> perhitungan
-        I11.Text = FormatRupiah(CDbl(FormatPlainNumber(I1.Text)) + CDbl(FormatPlainNumber(I3.Text)) + CDbl(FormatPlainNumber(I5.Text)) + CDbl(FormatPlainNumber(I7.Text)) - CDbl(FormatPlainNumber(I9.Text)))
-        I12.Text = FormatRupiah(CDbl(FormatPlainNumber(I2.Text)) + CDbl(FormatPlainNumber(I4.Text)) + CDbl(FormatPlainNumber(I6.Text)) + CDbl(FormatPlainNumber(I8.Text)) - CDbl(FormatPlainNumber(I10.Text)))
+        I11.Text = FormatRupiah(FormatPlainNumber(I1.Text) + FormatPlainNumber(I3.Text) + FormatPlainNumber(I5.Text) + FormatPlainNumber(I7.Text) - FormatPlainNumber(I9.Text))
+        I12.Text = FormatRupiah(FormatPlainNumber(I2.Text) + FormatPlainNumber(I4.Text) + FormatPlainNumber(I6.Text) + FormatPlainNumber(I8.Text) - FormatPlainNumber(I10.Text))
         ' Loss compensation (I13, I14) is subtracted per spouse. The result may be negative.
         I15.Text = FormatRupiah(FormatPlainNumber(I11.Text) - FormatPlainNumber(I13.Text))
         I16.Text = FormatRupiah(FormatPlainNumber(I12.Text) - FormatPlainNumber(I14.Text))
         ' The combined net income is floored at zero, so a loss for both spouses gives no negative
         ' base.
-        If (CDbl(FormatPlainNumber(I15.Text)) + CDbl(FormatPlainNumber(I16.Text))) > 0 Then
-            I17.Text = FormatRupiah(CDbl(FormatPlainNumber(I15.Text)) + CDbl(FormatPlainNumber(I16.Text)))
+        If (FormatPlainNumber(I15.Text) + FormatPlainNumber(I16.Text)) > 0 Then
+            I17.Text = FormatRupiah(FormatPlainNumber(I15.Text) + FormatPlainNumber(I16.Text))
         Else
             I17.Text = "0"
         End If
@@ -424,44 +423,44 @@ Public Class PhMt
             Else
                 I21.Text = "0"
             End If
-            I22.Text = FormatRupiah(CType(FormatPlainNumber(I21.Text) * LapisanTarif(0).Tarif / 100, Double))
+            I22.Text = FormatRupiah(FormatPlainNumber(I21.Text) * LapisanTarif(0).Tarif / 100)
 
             'lapisan 2
             If RibuanPenuh(FormatPlainNumber(I20.Text)) > LapisanTarif(1).BatasBawah Then
                 If RibuanPenuh(FormatPlainNumber(I20.Text)) > LapisanTarif(1).BatasAtas Then
                     I23.Text = FormatRupiah(LapisanTarif(1).BatasAtas - LapisanTarif(0).BatasAtas)
                 Else
-                    I23.Text = FormatRupiah(CType(RibuanPenuh(FormatPlainNumber(I20.Text)) - LapisanTarif(0).BatasAtas, Double))
+                    I23.Text = FormatRupiah(RibuanPenuh(FormatPlainNumber(I20.Text)) - LapisanTarif(0).BatasAtas)
                 End If
             Else
                 I23.Text = "0"
             End If
-            I24.Text = FormatRupiah(CType(FormatPlainNumber(I23.Text) * LapisanTarif(1).Tarif / 100, Double))
+            I24.Text = FormatRupiah(FormatPlainNumber(I23.Text) * LapisanTarif(1).Tarif / 100)
 
             'lapisan 3
             If RibuanPenuh(FormatPlainNumber(I20.Text)) > LapisanTarif(2).BatasBawah Then
                 If RibuanPenuh(FormatPlainNumber(I20.Text)) > LapisanTarif(2).BatasAtas Then
                     I25.Text = FormatRupiah(LapisanTarif(2).BatasAtas - LapisanTarif(1).BatasAtas)
                 Else
-                    I25.Text = FormatRupiah(CType(RibuanPenuh(FormatPlainNumber(I20.Text)) - LapisanTarif(1).BatasAtas, Double))
+                    I25.Text = FormatRupiah(RibuanPenuh(FormatPlainNumber(I20.Text)) - LapisanTarif(1).BatasAtas)
                 End If
             Else
                 I25.Text = "0"
             End If
-            I26.Text = FormatRupiah(CType(FormatPlainNumber(I25.Text) * LapisanTarif(2).Tarif / 100, Double))
+            I26.Text = FormatRupiah(FormatPlainNumber(I25.Text) * LapisanTarif(2).Tarif / 100)
 
             'lapisan 4
             If RibuanPenuh(FormatPlainNumber(I20.Text)) > LapisanTarif(3).BatasBawah Then
                 ' The last layer has no upper cap and takes everything above the third layer's
                 ' upper limit. Only four tariff rows are read.
-                I27.Text = FormatRupiah(CType(RibuanPenuh(FormatPlainNumber(I20.Text)) - LapisanTarif(2).BatasAtas, Double))
+                I27.Text = FormatRupiah(RibuanPenuh(FormatPlainNumber(I20.Text)) - LapisanTarif(2).BatasAtas)
             Else
                 I27.Text = "0"
             End If
-            I28.Text = FormatRupiah(CType(FormatPlainNumber(I27.Text) * LapisanTarif(3).Tarif / 100, Double))
+            I28.Text = FormatRupiah(FormatPlainNumber(I27.Text) * LapisanTarif(3).Tarif / 100)
             ' The total tax is computed by HitungPPh29 from I20, not by adding I22, I24, I26 and
             ' I28. Changing a layer here does not change I29.
-            I29.Text = FormatRupiah(CType(HitungPPh29(CType(FormatPlainNumber(I20.Text), Double), LapisanTarif), String))
+            I29.Text = FormatRupiah(CType(HitungPPh29(FormatPlainNumber(I20.Text), LapisanTarif), String))
             ' Each spouse's share is their own net income over the combined net income, times the
             ' total tax. With I15 = 60, I16 = 40, I17 = 100 and I29 = 10, I30 = 6 and I31 = 4.
             ' This branch runs only when I20 is above zero, which requires I17 to be above I19, so

@@ -24,18 +24,18 @@ Public Class L2
         Try
             listdetil.Open()
 
-            Dim lapisan0 = listdetil.GetListOfDetil(SESSION_SPT.IdSpt, 3, "D.2.A")
+            Dim dlist = listdetil.GetListOfDetil(SESSION_SPT.IdSpt, 3, "D.2.A")
 
             ' These columns are dropped so the grid does not auto-generate extra columns for them.
-            lapisan0.Columns.Remove("a1")
-            lapisan0.Columns.Remove("a2")
+            dlist.Columns.Remove("a1")
+            dlist.Columns.Remove("a2")
 
-            lapisan0.Columns.Remove("ket1")
-            lapisan0.Columns.Remove("ket2")
-            lapisan0.Columns.Remove("ket3")
+            dlist.Columns.Remove("ket1")
+            dlist.Columns.Remove("ket2")
+            dlist.Columns.Remove("ket3")
 
 
-            DataGridView1.DataSource = lapisan0
+            DataGridView1.DataSource = dlist
             DataGridView1.Refresh()
 
             ' The first row is preselected so Edit and Delete have a target right after loading.
@@ -78,31 +78,30 @@ Public Class L2
             ' Without a main return record, nothing is recalculated.
             If indukSptDb.IsIndukExist(SESSION_SPT.IdSpt) Then
                 Dim indukData As DataTemplate.IndukSpt = indukSptDb.GetInduk(SESSION_SPT.IdSpt)
-                Dim indukSptModify As DataTemplate.IndukSpt = indukData
                 Dim headerData As DataTemplate.HeaderList = dbAccess.GetHeader(SESSION_SPT.IdSpt, 3, "D.2.A")
 
-                indukSptModify.Attribute32 = headerData.JmlA3
+                indukData.Attribute32 = headerData.JmlA3
                 ' A positive result sets Attribute33 = 1 (payable) and a negative one sets
                 ' Attribute34 = 1 (overpaid); Attribute35 keeps the size. Example: 10,000,000 -
                 ' 12,000,000 gives -2,000,000, so Attribute35 = 2,000,000 and Attribute34 = 1.
-                Dim pajakTerhutang As Double = indukSptModify.Attribute31 - indukSptModify.Attribute32
-                indukSptModify.Attribute35 = Math.Abs(pajakTerhutang)
+                Dim pajakTerhutang As Double = indukData.Attribute31 - indukData.Attribute32
+                indukData.Attribute35 = Math.Abs(pajakTerhutang)
                 If pajakTerhutang = 0 Then
-                    indukSptModify.Attribute33 = 0
-                    indukSptModify.Attribute34 = 0
+                    indukData.Attribute33 = 0
+                    indukData.Attribute34 = 0
 
                 ElseIf pajakTerhutang > 0 Then
-                    indukSptModify.Attribute33 = 1
-                    indukSptModify.Attribute34 = 0
+                    indukData.Attribute33 = 1
+                    indukData.Attribute34 = 0
                 Else
-                    indukSptModify.Attribute33 = 0
-                    indukSptModify.Attribute34 = 1
+                    indukData.Attribute33 = 0
+                    indukData.Attribute34 = 1
                 End If
 
                 ' This is the balance after Attribute38 is subtracted; only its absolute value is
                 ' stored in Attribute42.
-                Dim saldoPPhterhutang As Double = pajakTerhutang - indukSptModify.Attribute38
-                indukSptModify.Attribute42 = Math.Abs(saldoPPhterhutang)
+                Dim saldoPPhterhutang As Double = pajakTerhutang - indukData.Attribute38
+                indukData.Attribute42 = Math.Abs(saldoPPhterhutang)
                 ' Flags 39/40 and fields 41, 43, 45 and 46 are reset only when the sign of the
                 ' balance no longer matches the stored flags. Choices already made for the same
                 ' sign survive a recalculation.
@@ -110,36 +109,36 @@ Public Class L2
                    (saldoPPhterhutang > 0 And indukData.Attribute39 = 1 And indukData.Attribute40 = 0) Or
                    (saldoPPhterhutang < 0 And indukData.Attribute39 = 0 And indukData.Attribute40 = 1)) Then
                     If saldoPPhterhutang = 0 Then
-                        indukSptModify.Attribute39 = 0
-                        indukSptModify.Attribute40 = 0
-                        indukSptModify.Attribute41 = ""
-                        indukSptModify.Attribute43 = 0
-                        indukSptModify.Attribute45 = 0
-                        indukSptModify.Attribute46 = 0
+                        indukData.Attribute39 = 0
+                        indukData.Attribute40 = 0
+                        indukData.Attribute41 = ""
+                        indukData.Attribute43 = 0
+                        indukData.Attribute45 = 0
+                        indukData.Attribute46 = 0
                     ElseIf saldoPPhterhutang > 0 Then
-                        indukSptModify.Attribute39 = 1
-                        indukSptModify.Attribute40 = 0
-                        indukSptModify.Attribute43 = 0
-                        indukSptModify.Attribute45 = 0
-                        indukSptModify.Attribute46 = 0
+                        indukData.Attribute39 = 1
+                        indukData.Attribute40 = 0
+                        indukData.Attribute43 = 0
+                        indukData.Attribute45 = 0
+                        indukData.Attribute46 = 0
                     Else
-                        indukSptModify.Attribute39 = 0
-                        indukSptModify.Attribute40 = 1
-                        indukSptModify.Attribute41 = ""
-                        indukSptModify.Attribute43 = 1
-                        indukSptModify.Attribute45 = 0
-                        indukSptModify.Attribute46 = 0
+                        indukData.Attribute39 = 0
+                        indukData.Attribute40 = 1
+                        indukData.Attribute41 = ""
+                        indukData.Attribute43 = 1
+                        indukData.Attribute45 = 0
+                        indukData.Attribute46 = 0
                     End If
                 End If
 
                 ' The instalment is one twelfth of Attribute35, passed through the rupiah
                 ' formatter, e.g. 2,400,000 gives 200,000.
-                If indukSptModify.Attribute48 = 1 Then
-                    indukSptModify.Attribute47 = _
-                        FormatPlainNumber(FormatRupiah(indukSptModify.Attribute35 / 12, False), False)
+                If indukData.Attribute48 = 1 Then
+                    indukData.Attribute47 = _
+                        FormatPlainNumber(FormatRupiah(indukData.Attribute35 / 12, False), False)
                 End If
 
-                indukSptDb.EditInduk(SESSION_SPT.IdSpt, indukSptModify)
+                indukSptDb.EditInduk(SESSION_SPT.IdSpt, indukData)
             End If
         Finally
             indukSptDb.Close()

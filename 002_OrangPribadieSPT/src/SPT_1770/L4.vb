@@ -110,7 +110,7 @@ Public Class L4
     ''' This always returns True, and any failure surfaces as an exception in the calling click
     ''' handler.
     ''' </summary>
-    Private Function SimpanDataL3() As Boolean
+    Private Function SimpanDataL4() As Boolean
         Dim m As New DataAccess.LampiranSpt(ACCESS_FILE_PATH)
         Try
             m.Open()
@@ -131,7 +131,7 @@ Public Class L4
         Try
             ' The attachment record must exist before the entry dialog opens; False with -1 opens
             ' the dialog for a new entry.
-            If SimpanDataL3() Then
+            If SimpanDataL4() Then
                 If InputD4A.ShowDialog(False, -1) = DialogResult.OK Then
                     LoadDataListA()
                 End If
@@ -196,7 +196,7 @@ Public Class L4
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Try
-            If SimpanDataL3() Then
+            If SimpanDataL4() Then
                 If InputD4B.ShowDialog(False, -1) = DialogResult.OK Then
                     LoadDataListB()
                 End If
@@ -252,7 +252,7 @@ Public Class L4
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Try
-            If SimpanDataL3() Then
+            If SimpanDataL4() Then
                 If InputD4C.ShowDialog(False, -1) = DialogResult.OK Then
                     LoadDataListC()
                 End If

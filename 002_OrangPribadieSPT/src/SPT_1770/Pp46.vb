@@ -109,7 +109,7 @@ Public Class Pp46
 
     End Sub
 
-    Private Sub UpadateL3()
+    Private Sub UpdateL3()
 
         Dim dalSPT As New DataAccess.LampiranSpt(Utility.ACCESS_FILE_PATH)
         Dim dal As New DataAccess.InputList(Utility.ACCESS_FILE_PATH)
@@ -158,7 +158,7 @@ Public Class Pp46
                 If InputD46.ShowDialog(False, -1) = Windows.Forms.DialogResult.OK Then
                     ' Reload first, because UpdateInduk reads the refreshed grid's row count.
                     Call Me.LoadDataList()
-                    Call UpadateL3()
+                    Call UpdateL3()
                     Call UpdateInduk()
                 End If
 
@@ -179,7 +179,7 @@ Public Class Pp46
                 ' The hidden "id" column carries idlist, the key of the entry to edit.
                 If InputD46.ShowDialog(True, CDbl(DataGridView1.Rows(DataGridView1.SelectedRows(0).Index).Cells("id").Value)) = Windows.Forms.DialogResult.OK Then
                     Call Me.LoadDataList()
-                    Call UpadateL3()
+                    Call UpdateL3()
                     Call UpdateInduk()
                 End If
 
@@ -213,7 +213,7 @@ Public Class Pp46
                         Call dal.UpdateHeader(DataGridView1.Rows(DataGridView1.SelectedRows(0).Index).Cells("idheader").Value)
 
                         Call Me.LoadDataList()
-                        Call Me.UpadateL3()
+                        Call Me.UpdateL3()
                         Call UpdateInduk()
 
                         Utility.ShowInfo("Data berhasil dihapus.")

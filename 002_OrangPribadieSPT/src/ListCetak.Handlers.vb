@@ -7,25 +7,25 @@ Partial Public Class ListCetak
         Dim dao As New DataAccess.HeaderSpt(ACCESS_FILE_PATH)
         Try
             dao.Open()
-            Dim xDt As DataTable = dao.GetListOfCetakanWithoutLampiran
+            Dim dt As DataTable = dao.GetListOfCetakanWithoutLampiran
             ' These added columns must exist before binding, since grid columns bind to them by
             ' DataPropertyName.
-            xDt.Columns.Add("jnsSptString")
-            xDt.Columns.Add("periodeBuku")
-            For k As Integer = 0 To xDt.Rows.Count - 1
+            dt.Columns.Add("jnsSptString")
+            dt.Columns.Add("periodeBuku")
+            For k As Integer = 0 To dt.Rows.Count - 1
                 ' Any jnsspt value other than 0 or 1 is shown as 1770 SS.
-                Select Case xDt.Rows(k)("jnsspt")
-                    Case 0 : xDt.Rows(k)("jnsSptString") = "1770"
-                    Case 1 : xDt.Rows(k)("jnsSptString") = "1770 S"
-                    Case Else : xDt.Rows(k)("jnsSptString") = "1770 SS"
+                Select Case dt.Rows(k)("jnsspt")
+                    Case JenisSPT.SPT17700115 : dt.Rows(k)("jnsSptString") = "1770"
+                    Case JenisSPT.SPT1770S0115 : dt.Rows(k)("jnsSptString") = "1770 S"
+                    Case Else : dt.Rows(k)("jnsSptString") = "1770 SS"
                 End Select
                 ' Builds the bookkeeping period as start month/year - end month/year, e.g.
                 ' msBk1=1, thBk1=Y, msBk2=12, thBk2=Y gives "1/Y - 12/Y".
-                xDt.Rows(k)("periodeBuku") = xDt.Rows(k)("msBk1").ToString & "/" & xDt.Rows(k)("thBk1").ToString & " - " & _
-                    xDt.Rows(k)("msBk2").ToString & "/" & xDt.Rows(k)("thBk2").ToString
+                dt.Rows(k)("periodeBuku") = dt.Rows(k)("msBk1").ToString & "/" & dt.Rows(k)("thBk1").ToString & " - " & _
+                    dt.Rows(k)("msBk2").ToString & "/" & dt.Rows(k)("thBk2").ToString
 
             Next
-            DataGridView1.DataSource = xDt
+            DataGridView1.DataSource = dt
             DataGridView1.Refresh()
 
         Catch ex As Exception
@@ -52,7 +52,7 @@ Partial Public Class ListCetak
             daoWp.Open()
             ' With no row selected, the click does nothing and shows no message.
             If DataGridView1.SelectedRows.Count > 0 Then
-                If CInt(DataGridView1.Rows(DataGridView1.SelectedRows.Item(0).Index).Cells("jnsSpt").Value) = 0 Then
+                If CInt(DataGridView1.Rows(DataGridView1.SelectedRows.Item(0).Index).Cells("jnsSpt").Value) = JenisSPT.SPT17700115 Then
                     Select Case DataGridView1.Rows(DataGridView1.SelectedRows.Item(0).Index).Cells("idFormulir").Value
                         Case 0
                             DocToPrint = PrepareInduk1770()
@@ -61,7 +61,7 @@ Partial Public Class ListCetak
                             ' still closes both connections.
                             Throw New Exception("UNDER CONSTRUCTION !")
                     End Select
-                ElseIf CInt(DataGridView1.Rows(DataGridView1.SelectedRows.Item(0).Index).Cells("jnsSpt").Value) = 1 Then
+                ElseIf CInt(DataGridView1.Rows(DataGridView1.SelectedRows.Item(0).Index).Cells("jnsSpt").Value) = JenisSPT.SPT1770S0115 Then
                     Select Case DataGridView1.Rows(DataGridView1.SelectedRows.Item(0).Index).Cells("idFormulir").Value
                         Case 0
                             DocToPrint = PrepareInduk1770S()

@@ -1,4 +1,3 @@
-Imports DataTemplate.SPT1770
 Imports DataAccess
 
 Namespace SPT_1770
@@ -14,12 +13,12 @@ Partial Public Class Induk
     Private Sub HitungOtomatis()
         Try
             'HITUNG PENGHASILAN
-            I16.Text = FormatRupiah(CDbl(FormatPlainNumber(I12.Text, False)) + CDbl(FormatPlainNumber(I13.Text, False)) + CDbl(FormatPlainNumber(I14.Text, False)) + CDbl(FormatPlainNumber(I15.Text, False)), False)
-            I18.Text = FormatRupiah(CDbl(FormatPlainNumber(I16.Text, False)) - CDbl(FormatPlainNumber(I17.Text, False)), False)
-            I20.Text = FormatRupiah(CDbl(FormatPlainNumber(I18.Text, False)) - CDbl(FormatPlainNumber(I19.Text, False)), False)
+            I16.Text = FormatRupiah(FormatPlainNumber(I12.Text, False) + FormatPlainNumber(I13.Text, False) + FormatPlainNumber(I14.Text, False) + FormatPlainNumber(I15.Text, False), False)
+            I18.Text = FormatRupiah(FormatPlainNumber(I16.Text, False) - FormatPlainNumber(I17.Text, False), False)
+            I20.Text = FormatRupiah(FormatPlainNumber(I18.Text, False) - FormatPlainNumber(I19.Text, False), False)
             'HITUNG PPH PASAL 21
-            If (CDbl(FormatPlainNumber(I20.Text, False)) - CDbl(FormatPlainNumber(I27.Text, False))) > 0 Then
-                I28.Text = FormatRupiah(CDbl(FormatPlainNumber(I20.Text, False)) - CDbl(FormatPlainNumber(I27.Text, False)), False)
+            If (FormatPlainNumber(I20.Text, False) - FormatPlainNumber(I27.Text, False)) > 0 Then
+                I28.Text = FormatRupiah(FormatPlainNumber(I20.Text, False) - FormatPlainNumber(I27.Text, False), False)
             Else
                 I28.Text = "0"
             End If
@@ -28,42 +27,43 @@ Partial Public Class Induk
             If I9.Checked Or I10.Checked Then
                 ' FG_PPH = 2 (NIHIL) TIDAK PERLU HITUNG PPH PSL 21
             ElseIf ChFgPph.Checked = False Then
-                I29.Text = FormatRupiah(HitungPPh29(CDbl(FormatPlainNumber(I28.Text, False)), LapisanTarif), False)
+                I29.Text = FormatRupiah(HitungPPh29(FormatPlainNumber(I28.Text, False), LapisanTarif), False)
             End If
 
-            I31.Text = FormatRupiah(CDbl(FormatPlainNumber(I29.Text, False)) + CDbl(FormatPlainNumber(I30.Text, False)), False)
-            ' hitung2 keeps the sign of the balance. I35 holds only its size, and I33/I34 record
-            ' the direction: both unchecked at zero, I33 when positive, I34 when negative.
-            Dim hitung2 As Double = CDbl(FormatPlainNumber(I31.Text, False)) - CDbl(FormatPlainNumber(I32.Text, False))
-            I35.Text = FormatRupiah(Math.Abs(CDbl(FormatPlainNumber(I31.Text, False)) - CDbl(FormatPlainNumber(I32.Text, False))), False)
-            If CDbl(FormatPlainNumber(I31.Text, False)) - CDbl(FormatPlainNumber(I32.Text, False)) = 0 Then
+            I31.Text = FormatRupiah(FormatPlainNumber(I29.Text, False) + FormatPlainNumber(I30.Text, False), False)
+            ' pajakTerhutang keeps the sign of the balance. I35 holds only its size, and I33/I34
+            ' record the direction: both unchecked at zero, I33 when positive, I34 when negative.
+            Dim pajakTerhutang As Double = FormatPlainNumber(I31.Text, False) - FormatPlainNumber(I32.Text, False)
+            I35.Text = FormatRupiah(Math.Abs(FormatPlainNumber(I31.Text, False) - FormatPlainNumber(I32.Text, False)), False)
+            If FormatPlainNumber(I31.Text, False) - FormatPlainNumber(I32.Text, False) = 0 Then
                 I33.Checked = False
                 I34.Checked = False
-            ElseIf CDbl(FormatPlainNumber(I31.Text, False)) - CDbl(FormatPlainNumber(I32.Text, False)) > 0 Then
+            ElseIf FormatPlainNumber(I31.Text, False) - FormatPlainNumber(I32.Text, False) > 0 Then
                 I33.Checked = True
                 I34.Checked = False
             Else
                 I33.Checked = False
                 I34.Checked = True
             End If
-            I38.Text = FormatRupiah(CDbl(FormatPlainNumber(I36.Text, False)) + CDbl(FormatPlainNumber(I37.Text, False)), False)
-            ' l encodes the current state of I39/I40: 0 when neither is checked, 1 for I39, 2 for
-            ' I40.
-            Dim l As String
+            I38.Text = FormatRupiah(FormatPlainNumber(I36.Text, False) + FormatPlainNumber(I37.Text, False), False)
+            ' statusI39I40 encodes the current state of I39/I40: 0 when neither is checked, 1 for
+            ' I39, 2 for I40.
+            Dim statusI39I40 As Integer
             If (I39.Checked = False And I40.Checked = False) Then
-                l = 0
+                statusI39I40 = 0
             ElseIf I39.Checked Then
-                l = 1
+                statusI39I40 = 1
             Else
-                l = 2
+                statusI39I40 = 2
             End If
-            ' I42 is the size of the balance left after I38 is taken from hitung2. For example,
-            ' hitung2 = 500,000 and I38 = 700,000 give I42 = 200,000, with a negative sign.
-            I42.Text = FormatRupiah(Math.Abs(hitung2 - CDbl(FormatPlainNumber(I38.Text, False))), False)
-            ' The flags are rewritten only when l disagrees with the sign of that balance. While
-            ' the sign stays the same, the user's choices in I43/I45/I46 are kept.
-            If Not ((l = 1 And ((hitung2 - CDbl(FormatPlainNumber(I38.Text, False))) > 0)) Or (l = 0 And ((hitung2 - CDbl(FormatPlainNumber(I38.Text, False))) = 0)) Or (l = 2 And ((hitung2 - CDbl(FormatPlainNumber(I38.Text, False))) < 0))) Then
-                If (hitung2 - CDbl(FormatPlainNumber(I38.Text, False))) = 0 Then
+            ' I42 is the size of the balance left after I38 is taken from pajakTerhutang. For
+            ' example, pajakTerhutang = 500,000 and I38 = 700,000 give I42 = 200,000, with a
+            ' negative sign.
+            I42.Text = FormatRupiah(Math.Abs(pajakTerhutang - FormatPlainNumber(I38.Text, False)), False)
+            ' The flags are rewritten only when statusI39I40 disagrees with the sign of that
+            ' balance. While the sign stays the same, the user's choices in I43/I45/I46 are kept.
+            If Not ((statusI39I40 = 1 And ((pajakTerhutang - FormatPlainNumber(I38.Text, False)) > 0)) Or (statusI39I40 = 0 And ((pajakTerhutang - FormatPlainNumber(I38.Text, False)) = 0)) Or (statusI39I40 = 2 And ((pajakTerhutang - FormatPlainNumber(I38.Text, False)) < 0))) Then
+                If (pajakTerhutang - FormatPlainNumber(I38.Text, False)) = 0 Then
                     I39.Checked = False
                     I40.Checked = False
                     I43.Enabled = False
@@ -73,7 +73,7 @@ Partial Public Class Induk
                     I45.Checked = False
                     I46.Checked = False
 
-                ElseIf (hitung2 - CDbl(FormatPlainNumber(I38.Text, False))) > 0 Then
+                ElseIf (pajakTerhutang - FormatPlainNumber(I38.Text, False)) > 0 Then
                     I39.Checked = True
                     I40.Checked = False
                     I43.Enabled = False
@@ -97,7 +97,7 @@ Partial Public Class Induk
             ' With I48 checked, I47 follows I35 divided by 12. For example, 1,200,000 gives
             ' 100,000.
             If I48.Checked Then
-                I47.Text = FormatRupiah(CDbl(FormatPlainNumber(I35.Text, False)) / 12, False) ''RATA2 
+                I47.Text = FormatRupiah(FormatPlainNumber(I35.Text, False) / 12, False) ''RATA2 
             End If
 
 
@@ -286,7 +286,7 @@ Partial Public Class Induk
 
     End Sub
 
-#Region "KeyDown Handler"
+#Region "KeyPress Handler"
 
     ''' <summary>
     ''' Enter moves to the next input, switching to its tab page first so the target can take focus.
@@ -488,12 +488,12 @@ Partial Public Class Induk
 
 #End Region
 
-#Region "CheckedChangedHAndler"
+#Region "CheckedChanged Handler"
     Private Sub I48_CheckedChanged(sender As Object, e As EventArgs) Handles I48.CheckedChanged
         ' Only the control that becomes checked acts; unchecking does nothing here. In averaging
         ' mode, I47 is locked to I35 / 12 and highlighted, and I58 is cleared.
         If sender.Checked Then
-            I47.Text = FormatRupiah((CDbl(FormatPlainNumber(I35.Text, False)) / 12), False) ''RATA2 
+            I47.Text = FormatRupiah((FormatPlainNumber(I35.Text, False) / 12), False) ''RATA2 
             I47.ReadOnly = True
             I47.BackColor = Color.Yellow
             I58.Checked = False

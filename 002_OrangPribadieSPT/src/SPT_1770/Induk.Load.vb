@@ -56,28 +56,28 @@ Partial Public Class Induk
 
     Private Sub LoadTarif()
         Dim objCtx As New Referensi(ACCESS_FILE_PATH)
-        Dim datatable As New DataTable
+        Dim dtTarif As New DataTable
 
         Try
             objCtx.Open()
-            datatable = objCtx.GetLapisanTarif17
+            dtTarif = objCtx.GetLapisanTarif17
 
             LapisanTarif = New List(Of Tarif)
 
             ' An empty table leaves LapisanTarif as an empty list instead of Nothing.
-            For i = 0 To datatable.Rows.Count - 1
-                Dim Tarif As New Tarif
-                Tarif.No = datatable.Rows(i)("Nomor")
-                Tarif.BatasBawah = datatable.Rows(i)("BatasBawah")
-                Tarif.BatasAtas = datatable.Rows(i)("BatasAtas")
-                Tarif.Tarif = datatable.Rows(i)("Tarif")
+            For i = 0 To dtTarif.Rows.Count - 1
+                Dim itemTarif As New Tarif
+                itemTarif.No = dtTarif.Rows(i)("Nomor")
+                itemTarif.BatasBawah = dtTarif.Rows(i)("BatasBawah")
+                itemTarif.BatasAtas = dtTarif.Rows(i)("BatasAtas")
+                itemTarif.Tarif = dtTarif.Rows(i)("Tarif")
 
-                LapisanTarif.Add(Tarif)
+                LapisanTarif.Add(itemTarif)
             Next
         Finally
             ' This disposes the table returned by the query; the empty one created above is only
             ' disposed when the query throws.
-            datatable.Dispose()
+            dtTarif.Dispose()
             objCtx.Close()
             objCtx.Dispose()
         End Try
@@ -86,35 +86,35 @@ Partial Public Class Induk
     Private Sub LoadPtkp()
         Dim objCtx As New Referensi(ACCESS_FILE_PATH)
 
-        Dim datatable As New DataTable
+        Dim dtPtkp As New DataTable
 
         Try
 
             objCtx.Open()
-            datatable = objCtx.GetPtkp
+            dtPtkp = objCtx.GetPtkp
 
             ' An empty table leaves LapisanPtkp as an empty list instead of Nothing.
             LapisanPtkp = New List(Of Ptkp)
 
-            For i = 0 To datatable.Rows.Count - 1
+            For i = 0 To dtPtkp.Rows.Count - 1
                 Dim itemPtkp As New Ptkp
 
-                itemPtkp.Ptkp = datatable.Rows(i)("ptkp")
+                itemPtkp.Ptkp = dtPtkp.Rows(i)("ptkp")
 
-                itemPtkp.PtkpTambahan = datatable.Rows(i)("ptkptanggungan")
+                itemPtkp.PtkpTambahan = dtPtkp.Rows(i)("ptkptanggungan")
 
                 ' The provider is Nothing, so "/" matches the current culture's date separator. A
                 ' value that fails to parse leaves the date at Date.MinValue and raises no error.
-                Date.TryParseExact(datatable.Rows(i)("tanggalawalberlaku"), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, itemPtkp.TglAwal)
+                Date.TryParseExact(dtPtkp.Rows(i)("tanggalawalberlaku"), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, itemPtkp.TglAwal)
 
-                Date.TryParseExact(datatable.Rows(i)("tanggalakhirberlaku"), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, itemPtkp.TglAkhir)
+                Date.TryParseExact(dtPtkp.Rows(i)("tanggalakhirberlaku"), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, itemPtkp.TglAkhir)
 
                 LapisanPtkp.Add(itemPtkp)
 
             Next
 
         Finally
-            datatable.Dispose()
+            dtPtkp.Dispose()
             objCtx.Close()
             objCtx.Dispose()
         End Try
@@ -135,11 +135,11 @@ Partial Public Class Induk
                     objCtx1.Open()
                     objCtx2.Open()
 
-                    Dim DataFref As DataTemplate.LampiranSpt = objCtx1.GetLampiranSpt(SESSION_SPT.IdSpt, 2)
-                    Dim DataC As DataTemplate.LampiranSpt = objCtx1.GetLampiranSpt(SESSION_SPT.IdSpt, 10)
+                    Dim DataL1Hal1 As DataTemplate.LampiranSpt = objCtx1.GetLampiranSpt(SESSION_SPT.IdSpt, 2)
+                    Dim DataL1Hal2 As DataTemplate.LampiranSpt = objCtx1.GetLampiranSpt(SESSION_SPT.IdSpt, 10)
 
-                    Dim DataHeaderC As HeaderList = objCtx2.GetHeader(SESSION_SPT.IdSpt, 10, "D.1.C")
-                    Dim DataHeaderA3 As HeaderList = objCtx2.GetHeader(SESSION_SPT.IdSpt, 3, "D.2.A")
+                    Dim DataHeaderD1C As HeaderList = objCtx2.GetHeader(SESSION_SPT.IdSpt, 10, "D.1.C")
+                    Dim DataHeaderD2A As HeaderList = objCtx2.GetHeader(SESSION_SPT.IdSpt, 3, "D.2.A")
 
                     Idk.Attribute1 = DataProfil.npwp
                     Idk.Attribute2 = DataProfil.nama
@@ -165,13 +165,13 @@ Partial Public Class Induk
                     ' This is an exact string match; any other method value takes its figure from
                     ' attachment 10 instead of attachment 2.
                     If DataProfil.metode = "Pembukuan" Then
-                        Idk.Attribute12 = DataFref.Attribute22
+                        Idk.Attribute12 = DataL1Hal1.Attribute22
                     Else
-                        Idk.Attribute12 = DataC.Attribute18
+                        Idk.Attribute12 = DataL1Hal2.Attribute18
                     End If
 
-                    Idk.Attribute13 = DataHeaderC.JmlA3
-                    Idk.Attribute14 = DataC.Attribute24
+                    Idk.Attribute13 = DataHeaderD1C.JmlA3
+                    Idk.Attribute14 = DataL1Hal2.Attribute24
                     ' CLng converts each part before adding, so the sum is Long arithmetic; a
                     ' total beyond the Long range throws OverflowException. Example: 100,000,000 +
                     ' 5,000,000 + 0 = 105,000,000.
@@ -187,7 +187,7 @@ Partial Public Class Induk
                     Idk.Attribute29 = HitungPPh29(Idk.Attribute28, LapisanTarif)
 
                     Idk.Attribute31 = Idk.Attribute29
-                    Idk.Attribute32 = DataHeaderA3.JmlA3
+                    Idk.Attribute32 = DataHeaderD2A.JmlA3
                     ' Only the size of the difference is kept here; its sign goes into the flags
                     ' below. Example: 10,000,000 due and 12,500,000 paid gives 2,500,000.
                     Idk.Attribute35 = Math.Abs(Idk.Attribute31 - Idk.Attribute32)

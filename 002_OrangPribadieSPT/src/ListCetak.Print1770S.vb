@@ -44,7 +44,7 @@ Partial Public Class ListCetak
             Dim penLine As New Pen(System.Drawing.Brushes.Black, 0)
             Dim sfRight As New System.Drawing.StringFormat, sfCenter As New System.Drawing.StringFormat
             Dim rectBox As Rectangle
-            Dim i As Integer, w As Integer, a As Integer, b As Integer, c As Integer, str As String
+            Dim i As Integer, w As Integer, a As Integer, str As String
             Dim arrStr() As String, unit As String, ratusan As String, rp As String
 
             ' Right-to-left direction with the default near alignment places text against the
